@@ -7,8 +7,6 @@ Partial Public Class FrmBent
   Public WithEvents LblElevation As System.Windows.Forms.Label
   Private WithEvents Button2 As Button
 
-  Private Property cmdBent As System.Windows.Forms.Button
-
   ''' <summary>
   ''' Headers and visibility are set by column index, so the designer column order must stay as
   ''' declared: BentNumber is 0 and Without_PD is 18.

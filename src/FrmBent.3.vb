@@ -113,7 +113,7 @@ Partial Public Class FrmBent
                 ' produce duplicate column names in dtAllBents. Distinct over all rows must keep
                 ' the full row count, so any repeated bent number fails; the check runs again for
                 ' each row.
-                Dim allBentNumsList As List(Of String) = (From x In gvBent.Rows.Cast(Of DataGridViewRow)() Select x.Cells("BentNumber").Value.ToString()).Distinct().ToList()   'code to ensure bent numbers are unique
+                Dim allBentNumsList As List(Of String) = (From x In gvBent.Rows.Cast(Of DataGridViewRow)() Select BentNumber = x.Cells("BentNumber").Value.ToString()).Distinct().ToList()   'code to ensure bent numbers are unique
                 If allBentNumsList.Count = gvBent.Rows.Count Then
                 Else
                     MsgBox(" Each Bent Number must be unique. ", vbCritical, " Data Entry Message")
@@ -265,7 +265,7 @@ Partial Public Class FrmBent
                 Diam = SizeChoice / 12.0 * 0.3048
             End If
 
-            PileType = 9 ' friction pile   
+            Declarations.PileType = 9 ' friction pile   
             Select Case h.Cells(3).Value    ' identifies whether the pile is square concrete or round concrete
                 Case "Square Concrete"
                     PileShape = 0
@@ -348,7 +348,7 @@ Partial Public Class FrmBent
             Ds = D2
             ' Ds starts at D2 and advances to the first index with a SandValue of at least 0.5.
             ' Like the depth loops, it has no upper bound.
-            Do Until SandValue(Ds) >= 0.5
+            Do Until Philipponnat.SandValue(Ds) >= 0.5
                 Ds = Ds + 1
             Loop
 

@@ -1,8 +1,5 @@
 Module SoilClassificationBoth
 
-    Public PileType, PileShape As Short
-    Public PileTopElev, PileTipElev As Single
-    Public Diam, Perimeter, Area, SizeChoice As Single
     Public Qn(), Isb(), Qn_zone1(), Qn_zone8or9(), Robertson2010() As Single
     Public Pa As Single   'Pa = Atmospheric Pressure as One Atmosphere used in Robertson2010
 
