@@ -986,6 +986,7 @@ SkipLine:
 
         'file successfully opened
         NumOfLines = LineCount - 1
+        Declarations.NumOfLines = NumOfLines
 
         If Not ZeroDepthFlag Then
             line1 = "Cone Data File: " & InFileName & _
