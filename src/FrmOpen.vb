@@ -315,7 +315,7 @@ OpenFile_Click_Error:
             FrmConeFactors.ShowDialog()
         ElseIf Units = 2 Then
             'values are in Mpa and meters
-            For i = 1 To NumOfLines
+            For i = 0 To NumOfLines
                 ' Metres to feet and MPa to tsf, for example 3.048 m / 0.3048 = 10 ft and 2 MPa ×
                 ' 10.44 = 20.88 tsf.
                 Declarations.Depth(i) = CSng(Declarations.Depth(i) / 0.3048)

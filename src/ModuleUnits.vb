@@ -7,7 +7,7 @@ Public Module ModuleUnits
         '****converts depth to feet and scales the readings by Schmertmann's calibration constant (0.09576 for tip, sleeve and pore pressure readings)
         Dim N As Short
 
-        For N = 1 To FrmOpen.NumOfLines
+        For N = 0 To FrmOpen.NumOfLines
             ' The loop runs to FrmOpen.NumOfLines, while the other conversions in this module run
             ' to NumOfIncr.
             Depth(N) = CSng(Depth(N) * 3.28084)

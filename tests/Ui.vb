@@ -45,6 +45,12 @@ Public Module Ui
         End Using
         OnModal = Nothing
         Answers.Clear()
+        ' Each test starts from closed forms, as a new start of the program would.
+        work.Add(Sub()
+                     For Each form In Application.OpenForms.Cast(Of Form)().ToList()
+                         form.Dispose()
+                     Next
+                 End Sub)
         If failure IsNot Nothing Then Throw New Exception(failure.ToString(), failure)
     End Sub
 
@@ -107,6 +113,17 @@ Public Module Ui
             Next
         Next
     End Function
+
+    ''' <summary>A control of the form by its name, private ones too.</summary>
+    Public Function Find(Of T As Control)(form As Form, name As String) As T
+        Return CType(form.Controls.Find(name, True).First(), T)
+    End Function
+
+    ''' <summary>Clicks a link label as the user does.</summary>
+    Public Sub ClickLink(form As Form, name As String)
+        Dim link = Find(Of LinkLabel)(form, name)
+        GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+    End Sub
 
     ''' <summary>Writes a file under the test folder and gives its full path.</summary>
     Public Function DataFile(name As String, ParamArray lines As String()) As String
