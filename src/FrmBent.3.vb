@@ -309,7 +309,7 @@ Partial Public Class FrmBent
 
             ' For the nobore case, indices above that depth are set with Initial, and indices from
             ' D3 to NumOfIncr are analysed.
-            For I = 1 To D3 - 1
+            For I = 0 To D3 - 1
                 Nobore.Initial(I)
             Next I
 
@@ -324,7 +324,7 @@ Partial Public Class FrmBent
             Loop
             ' The prebore case uses the same split at D1, the depth of local scour, and its
             ' Analysis also receives D1 as the start index.
-            For I = 1 To D1 - 1
+            For I = 0 To D1 - 1
                 ShortTermCasing.Initial(I)
             Next I
 
@@ -352,7 +352,7 @@ Partial Public Class FrmBent
                 Ds = Ds + 1
             Loop
 
-            For I = 1 To D2 - 1
+            For I = 0 To D2 - 1
                 LongTermScour.Initial(I)
             Next I
 

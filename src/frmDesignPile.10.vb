@@ -129,8 +129,7 @@ Partial Public Class FrmDesignPile
                         Exit Sub
                     End If
 
-                    ' Scans from the second-to-last row toward row 0. Starting at Count - 2 keeps
-                    ' the row i + 1 read by the interpolation inside the table. The scan stops at
+                    ' Scans from the second-to-last row toward row 0. The scan stops at
                     ' its first hit, so the row used is the one nearest the end of the table where
                     ' this column meets or brackets the required resistance.
                     For i As Integer = dat.Rows.Count - 2 To 0 Step -1
@@ -152,15 +151,13 @@ Partial Public Class FrmDesignPile
                             If CSng(dat.Rows(i - 1)("LCPC_Ult")) < CSng(TxtPileLoad.Text) Then
 
                                 ' Linear interpolation for the elevation at which this column
-                                ' equals the required resistance. The fraction comes from the
-                                ' capacity step between rows i and i - 1. It is then applied to
-                                ' the elevation step between rows i and i + 1. Example: load 400,
-                                ' row i 420, row i - 1 380, Elev 50 at row i and 48 at row i + 1.
-                                ' (400 - 420) / (380 - 420) = 0.5, times (48 - 50) = -1, plus 50
-                                ' gives 49.00. The text box string and the cell objects are
+                                ' equals the required resistance, between rows i and i - 1.
+                                ' Example: load 400, row i 420, row i - 1 380, Elev 50 at row i
+                                ' and 52 at row i - 1. (400 - 420) / (380 - 420) = 0.5, times
+                                ' (52 - 50) = 1, plus 50 gives 51.00. The text box string and the cell objects are
                                 ' combined by late-bound arithmetic, so both must convert to
                                 ' numbers.
-                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("LCPC_Ult")) / (dat.Rows(i - 1)("LCPC_Ult") - dat.Rows(i)("LCPC_Ult"))) * (dat.Rows(i + 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
+                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("LCPC_Ult")) / (dat.Rows(i - 1)("LCPC_Ult") - dat.Rows(i)("LCPC_Ult"))) * (dat.Rows(i - 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
                                 Exit For
                             End If
 
@@ -188,7 +185,7 @@ Partial Public Class FrmDesignPile
 
                             If CSng(dat.Rows(i - 1)("LCPC_Ult_Design")) < CSng(TxtPileLoad.Text) Then
 
-                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("LCPC_Ult_Design")) / (dat.Rows(i - 1)("LCPC_Ult_Design") - dat.Rows(i)("LCPC_Ult_Design"))) * (dat.Rows(i + 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
+                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("LCPC_Ult_Design")) / (dat.Rows(i - 1)("LCPC_Ult_Design") - dat.Rows(i)("LCPC_Ult_Design"))) * (dat.Rows(i - 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
                                 Exit For
                             End If
 
@@ -212,7 +209,7 @@ Partial Public Class FrmDesignPile
 
                             If CSng(dat.Rows(i - 1)("LCPC_Ult_Prebore")) < CSng(TxtPileLoad.Text) Then
 
-                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("LCPC_Ult_Prebore")) / (dat.Rows(i - 1)("LCPC_Ult_Prebore") - dat.Rows(i)("LCPC_Ult_Prebore"))) * (dat.Rows(i + 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
+                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("LCPC_Ult_Prebore")) / (dat.Rows(i - 1)("LCPC_Ult_Prebore") - dat.Rows(i)("LCPC_Ult_Prebore"))) * (dat.Rows(i - 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
                                 Exit For
                             End If
 
@@ -237,7 +234,7 @@ Partial Public Class FrmDesignPile
 
                             If CSng(dat.Rows(i - 1)("Schmert_Ult")) < CSng(TxtPileLoad.Text) Then
 
-                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("Schmert_Ult")) / (dat.Rows(i - 1)("Schmert_Ult") - dat.Rows(i)("Schmert_Ult"))) * (dat.Rows(i + 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
+                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("Schmert_Ult")) / (dat.Rows(i - 1)("Schmert_Ult") - dat.Rows(i)("Schmert_Ult"))) * (dat.Rows(i - 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
                                 Exit For
                             End If
 
@@ -262,7 +259,7 @@ Partial Public Class FrmDesignPile
 
                             If CSng(dat.Rows(i - 1)("Schmert_Ult_Design")) < CSng(TxtPileLoad.Text) Then
 
-                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("Schmert_Ult_Design")) / (dat.Rows(i - 1)("Schmert_Ult_Design") - dat.Rows(i)("Schmert_Ult_Design"))) * (dat.Rows(i + 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
+                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("Schmert_Ult_Design")) / (dat.Rows(i - 1)("Schmert_Ult_Design") - dat.Rows(i)("Schmert_Ult_Design"))) * (dat.Rows(i - 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
                                 Exit For
                             End If
 
@@ -287,7 +284,7 @@ Partial Public Class FrmDesignPile
 
                             If CSng(dat.Rows(i - 1)("Schmert_Ult_Prebore")) < CSng(TxtPileLoad.Text) Then
 
-                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("Schmert_Ult_Prebore")) / (dat.Rows(i - 1)("Schmert_Ult_Prebore") - dat.Rows(i)("Schmert_Ult_Prebore"))) * (dat.Rows(i + 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
+                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("Schmert_Ult_Prebore")) / (dat.Rows(i - 1)("Schmert_Ult_Prebore") - dat.Rows(i)("Schmert_Ult_Prebore"))) * (dat.Rows(i - 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
                                 Exit For
                             End If
 
@@ -312,7 +309,7 @@ Partial Public Class FrmDesignPile
 
                             If CSng(dat.Rows(i - 1)("DeRuiter_Ult")) < CSng(TxtPileLoad.Text) Then
 
-                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("DeRuiter_Ult")) / (dat.Rows(i - 1)("DeRuiter_Ult") - dat.Rows(i)("DeRuiter_Ult"))) * (dat.Rows(i + 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
+                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("DeRuiter_Ult")) / (dat.Rows(i - 1)("DeRuiter_Ult") - dat.Rows(i)("DeRuiter_Ult"))) * (dat.Rows(i - 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
                                 Exit For
                             End If
 
@@ -337,7 +334,7 @@ Partial Public Class FrmDesignPile
 
                             If CSng(dat.Rows(i - 1)("DeRuiter_Ult_Design")) < CSng(TxtPileLoad.Text) Then
 
-                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("DeRuiter_Ult_Design")) / (dat.Rows(i - 1)("DeRuiter_Ult_Design") - dat.Rows(i)("DeRuiter_Ult_Design"))) * (dat.Rows(i + 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
+                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("DeRuiter_Ult_Design")) / (dat.Rows(i - 1)("DeRuiter_Ult_Design") - dat.Rows(i)("DeRuiter_Ult_Design"))) * (dat.Rows(i - 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
                                 Exit For
                             End If
 
@@ -362,7 +359,7 @@ Partial Public Class FrmDesignPile
 
                             If CSng(dat.Rows(i - 1)("DeRuiter_Ult_Prebore")) < CSng(TxtPileLoad.Text) Then
 
-                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("DeRuiter_Ult_Prebore")) / (dat.Rows(i - 1)("DeRuiter_Ult_Prebore") - dat.Rows(i)("DeRuiter_Ult_Prebore"))) * (dat.Rows(i + 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
+                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("DeRuiter_Ult_Prebore")) / (dat.Rows(i - 1)("DeRuiter_Ult_Prebore") - dat.Rows(i)("DeRuiter_Ult_Prebore"))) * (dat.Rows(i - 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
                                 Exit For
                             End If
 
@@ -386,7 +383,7 @@ Partial Public Class FrmDesignPile
 
                             If CSng(dat.Rows(i - 1)("Probabilistic_Ult")) < CSng(TxtPileLoad.Text) Then
 
-                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("Probabilistic_Ult")) / (dat.Rows(i - 1)("Probabilistic_Ult") - dat.Rows(i)("Probabilistic_Ult"))) * (dat.Rows(i + 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
+                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("Probabilistic_Ult")) / (dat.Rows(i - 1)("Probabilistic_Ult") - dat.Rows(i)("Probabilistic_Ult"))) * (dat.Rows(i - 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
                                 Exit For
                             End If
 
@@ -410,7 +407,7 @@ Partial Public Class FrmDesignPile
 
                             If CSng(dat.Rows(i - 1)("Probabilistic_Ult_Design")) < CSng(TxtPileLoad.Text) Then
 
-                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("Probabilistic_Ult_Design")) / (dat.Rows(i - 1)("Probabilistic_Ult_Design") - dat.Rows(i)("Probabilistic_Ult_Design"))) * (dat.Rows(i + 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
+                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("Probabilistic_Ult_Design")) / (dat.Rows(i - 1)("Probabilistic_Ult_Design") - dat.Rows(i)("Probabilistic_Ult_Design"))) * (dat.Rows(i - 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
                                 Exit For
                             End If
 
@@ -434,7 +431,7 @@ Partial Public Class FrmDesignPile
 
                             If CSng(dat.Rows(i - 1)("Probabilistic_Ult_Prebore")) < CSng(TxtPileLoad.Text) Then
 
-                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("Probabilistic_Ult_Prebore")) / (dat.Rows(i - 1)("Probabilistic_Ult_Prebore") - dat.Rows(i)("Probabilistic_Ult_Prebore"))) * (dat.Rows(i + 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
+                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("Probabilistic_Ult_Prebore")) / (dat.Rows(i - 1)("Probabilistic_Ult_Prebore") - dat.Rows(i)("Probabilistic_Ult_Prebore"))) * (dat.Rows(i - 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
                                 Exit For
                             End If
 
@@ -458,7 +455,7 @@ Partial Public Class FrmDesignPile
 
                             If CSng(dat.Rows(i - 1)("Philipponnat_Ult")) < CSng(TxtPileLoad.Text) Then
 
-                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("Philipponnat_Ult")) / (dat.Rows(i - 1)("Philipponnat_Ult") - dat.Rows(i)("Philipponnat_Ult"))) * (dat.Rows(i + 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
+                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("Philipponnat_Ult")) / (dat.Rows(i - 1)("Philipponnat_Ult") - dat.Rows(i)("Philipponnat_Ult"))) * (dat.Rows(i - 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
                                 Exit For
                             End If
 
@@ -482,7 +479,7 @@ Partial Public Class FrmDesignPile
 
                             If CSng(dat.Rows(i - 1)("Philipponnat_Ult_Design")) < CSng(TxtPileLoad.Text) Then
 
-                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("Philipponnat_Ult_Design")) / (dat.Rows(i - 1)("Philipponnat_Ult_Design") - dat.Rows(i)("Philipponnat_Ult_Design"))) * (dat.Rows(i + 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
+                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("Philipponnat_Ult_Design")) / (dat.Rows(i - 1)("Philipponnat_Ult_Design") - dat.Rows(i)("Philipponnat_Ult_Design"))) * (dat.Rows(i - 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
                                 Exit For
                             End If
 
@@ -506,7 +503,7 @@ Partial Public Class FrmDesignPile
 
                             If CSng(dat.Rows(i - 1)("Philipponnat_Ult_Prebore")) < CSng(TxtPileLoad.Text) Then
 
-                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("Philipponnat_Ult_Prebore")) / (dat.Rows(i - 1)("Philipponnat_Ult_Prebore") - dat.Rows(i)("Philipponnat_Ult_Prebore"))) * (dat.Rows(i + 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
+                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("Philipponnat_Ult_Prebore")) / (dat.Rows(i - 1)("Philipponnat_Ult_Prebore") - dat.Rows(i)("Philipponnat_Ult_Prebore"))) * (dat.Rows(i - 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
                                 Exit For
                             End If
 
@@ -530,7 +527,7 @@ Partial Public Class FrmDesignPile
 
                             If CSng(dat.Rows(i - 1)("ERTC3_Ult")) < CSng(TxtPileLoad.Text) Then
 
-                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("ERTC3_Ult")) / (dat.Rows(i - 1)("ERTC3_Ult") - dat.Rows(i)("ERTC3_Ult"))) * (dat.Rows(i + 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
+                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("ERTC3_Ult")) / (dat.Rows(i - 1)("ERTC3_Ult") - dat.Rows(i)("ERTC3_Ult"))) * (dat.Rows(i - 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
                                 Exit For
                             End If
 
@@ -554,7 +551,7 @@ Partial Public Class FrmDesignPile
 
                             If CSng(dat.Rows(i - 1)("ERTC3_Ult_Design")) < CSng(TxtPileLoad.Text) Then
 
-                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("ERTC3_Ult_Design")) / (dat.Rows(i - 1)("ERTC3_Ult_Design") - dat.Rows(i)("ERTC3_Ult_Design"))) * (dat.Rows(i + 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
+                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("ERTC3_Ult_Design")) / (dat.Rows(i - 1)("ERTC3_Ult_Design") - dat.Rows(i)("ERTC3_Ult_Design"))) * (dat.Rows(i - 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
                                 Exit For
                             End If
 
@@ -578,7 +575,7 @@ Partial Public Class FrmDesignPile
 
                             If CSng(dat.Rows(i - 1)("ERTC3_Ult_Prebore")) < CSng(TxtPileLoad.Text) Then
 
-                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("ERTC3_Ult_Prebore")) / (dat.Rows(i - 1)("ERTC3_Ult_Prebore") - dat.Rows(i)("ERTC3_Ult_Prebore"))) * (dat.Rows(i + 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
+                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("ERTC3_Ult_Prebore")) / (dat.Rows(i - 1)("ERTC3_Ult_Prebore") - dat.Rows(i)("ERTC3_Ult_Prebore"))) * (dat.Rows(i - 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
                                 Exit For
                             End If
 
@@ -604,7 +601,7 @@ Partial Public Class FrmDesignPile
 
                             If CSng(dat.Rows(i - 1)("ModSchmert_Ult")) < CSng(TxtPileLoad.Text) Then
 
-                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("ModSchmert_Ult")) / (dat.Rows(i - 1)("ModSchmert_Ult") - dat.Rows(i)("ModSchmert_Ult"))) * (dat.Rows(i + 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
+                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("ModSchmert_Ult")) / (dat.Rows(i - 1)("ModSchmert_Ult") - dat.Rows(i)("ModSchmert_Ult"))) * (dat.Rows(i - 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
                                 Exit For
                             End If
 
@@ -629,7 +626,7 @@ Partial Public Class FrmDesignPile
 
                             If CSng(dat.Rows(i - 1)("ModSchmert_Ult_Design")) < CSng(TxtPileLoad.Text) Then
 
-                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("ModSchmert_Ult_Design")) / (dat.Rows(i - 1)("ModSchmert_Ult_Design") - dat.Rows(i)("ModSchmert_Ult_Design"))) * (dat.Rows(i + 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
+                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("ModSchmert_Ult_Design")) / (dat.Rows(i - 1)("ModSchmert_Ult_Design") - dat.Rows(i)("ModSchmert_Ult_Design"))) * (dat.Rows(i - 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
                                 Exit For
                             End If
 
@@ -654,7 +651,7 @@ Partial Public Class FrmDesignPile
 
                             If CSng(dat.Rows(i - 1)("ModSchmert_Ult_Prebore")) < CSng(TxtPileLoad.Text) Then
 
-                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("ModSchmert_Ult_Prebore")) / (dat.Rows(i - 1)("ModSchmert_Ult_Prebore") - dat.Rows(i)("ModSchmert_Ult_Prebore"))) * (dat.Rows(i + 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
+                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("ModSchmert_Ult_Prebore")) / (dat.Rows(i - 1)("ModSchmert_Ult_Prebore") - dat.Rows(i)("ModSchmert_Ult_Prebore"))) * (dat.Rows(i - 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
                                 Exit For
                             End If
 
@@ -678,7 +675,7 @@ Partial Public Class FrmDesignPile
 
                             If CSng(dat.Rows(i - 1)("Combined_Ult")) < CSng(TxtPileLoad.Text) Then
 
-                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("Combined_Ult")) / (dat.Rows(i - 1)("Combined_Ult") - dat.Rows(i)("Combined_Ult"))) * (dat.Rows(i + 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
+                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("Combined_Ult")) / (dat.Rows(i - 1)("Combined_Ult") - dat.Rows(i)("Combined_Ult"))) * (dat.Rows(i - 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
                                 Exit For
                             End If
 
@@ -702,7 +699,7 @@ Partial Public Class FrmDesignPile
 
                             If CSng(dat.Rows(i - 1)("Combined_Ult_Design")) < CSng(TxtPileLoad.Text) Then
 
-                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("Combined_Ult_Design")) / (dat.Rows(i - 1)("Combined_Ult_Design") - dat.Rows(i)("Combined_Ult_Design"))) * (dat.Rows(i + 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
+                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("Combined_Ult_Design")) / (dat.Rows(i - 1)("Combined_Ult_Design") - dat.Rows(i)("Combined_Ult_Design"))) * (dat.Rows(i - 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
                                 Exit For
                             End If
 
@@ -726,7 +723,7 @@ Partial Public Class FrmDesignPile
 
                             If CSng(dat.Rows(i - 1)("Combined_Ult_Prebore")) < CSng(TxtPileLoad.Text) Then
 
-                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("Combined_Ult_Prebore")) / (dat.Rows(i - 1)("Combined_Ult_Prebore") - dat.Rows(i)("Combined_Ult_Prebore"))) * (dat.Rows(i + 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
+                                TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("Combined_Ult_Prebore")) / (dat.Rows(i - 1)("Combined_Ult_Prebore") - dat.Rows(i)("Combined_Ult_Prebore"))) * (dat.Rows(i - 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
                                 Exit For
                             End If
 

@@ -115,7 +115,8 @@ Partial Public Class FrmDesignPile
             D3 = D3 + 1
         Loop
 
-        For i As Integer = 1 To D3 - 1
+        ' Starting at 0 makes Initial size the arrays for this sounding even when D3 is 1.
+        For i As Integer = 0 To D3 - 1
             Nobore.Initial(i)
         Next i
 
@@ -129,7 +130,7 @@ Partial Public Class FrmDesignPile
             D1 = D1 + 1
         Loop
 
-        For i As Integer = 1 To D1 - 1
+        For i As Integer = 0 To D1 - 1
             ShortTermCasing.Initial(i)
         Next i
         For i As Integer = D1 To NumOfIncr
@@ -160,7 +161,7 @@ Partial Public Class FrmDesignPile
         Loop
 
 
-        For i As Integer = 1 To D2 - 1
+        For i As Integer = 0 To D2 - 1
             LongTermScour.Initial(i)
         Next i
 

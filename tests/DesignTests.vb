@@ -1,10 +1,86 @@
+Imports System.Windows.Forms.DataVisualization.Charting
+
+''' <summary>FrmDesignPile: pile setup, capacity curves, pile length from load, capacity from length.</summary>
 Public Class DesignTests
+    Private Shared Function Enabled(design As FrmDesignPile) As String
+        Return String.Join(",", design.Chart2.Series.Skip(10).Where(Function(s) s.Enabled).Select(Function(s) s.Name).OrderBy(Function(n) n))
+    End Function
+
     <Fact>
     Public Sub CapacityCurvesAreDrawnForTheCheckedMethods()
         Ui.Run(Sub()
                    Dim design = Flow.Designed()
                    Assert.Empty(Ui.Messages.Skip(1))
-                   Assert.True(design.Chart2.Series.Count > 10)
+                   Assert.Equal("LCPC_Ult_Design,Schmert_Ult_Design", Enabled(design))
+                   design.Chart2.Refresh()
+                   Dim curve As DataPoint = design.Chart2.Series("LCPC_Ult_Design").Points(100)
+                   Assert.Equal(LongTermScour.LCPC_Ult_lt(100), curve.XValue, 3)
+                   Assert.Equal(Elev(100), curve.YValues(0), 3)
+                   Assert.True(design.Chart4.Visible)
+               End Sub)
+    End Sub
+
+    ''' <summary>Opens Pile Design Parameters with the LCPC design case chosen.</summary>
+    Private Shared Function DesignPanel() As FrmDesignPile
+        Dim design = Flow.Designed()
+        design.btnSwitch.PerformClick()
+        design.cmbxDesign.SelectedItem = "LCPC_Design"
+        Return design
+    End Function
+
+    <Fact>
+    Public Sub PileLengthComesFromTheFactoredLoad()
+        Ui.Run(Sub()
+                   Dim design = DesignPanel()
+                   design.TxtPileCutoff.Text = "2"
+                   design.TxtResistance.Text = "0.5"
+                   design.TxtFactoredLoad.Text = "100"
+                   Ui.Find(Of Button)(design, "btnGraphPileLength").PerformClick()
+                   Assert.Equal("200|20|-24|26", String.Join("|", design.TxtPileLoad.Text, design.TxtMinScourPenetration.Text, design.TxtMinTipScour.Text, design.txtPileLengthforScour.Text))
+                   ' The tip for capacity lies between the two increments whose design capacities bracket 200 tons.
+                   Dim below As Integer = Enumerable.Range(1, NumOfIncr - 1).Last(Function(i) LongTermScour.LCPC_Ult_lt(i - 1) < 200 AndAlso LongTermScour.LCPC_Ult_lt(i) > 200)
+                   Dim tip As Double = CDbl(design.TxtMinTipCap.Text)
+                   Dim share As Double = (200 - LongTermScour.LCPC_Ult_lt(below)) / (LongTermScour.LCPC_Ult_lt(below - 1) - LongTermScour.LCPC_Ult_lt(below))
+                   Assert.Equal(Elev(below) + share * (Elev(below - 1) - Elev(below)), tip, 2)
+                   Assert.Equal(Math.Round(2 - tip, 2), CDbl(design.txtPileLengthforCapacity.Text))
+                   Assert.Equal(Math.Ceiling(Math.Max(2 - tip, 26)), CDbl(design.TxtDesign.Text))
+                   Assert.True(design.Chart2.Series("ReqPileLength").Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MissingLoadOrFactorIsRefused()
+        Ui.Run(Sub()
+                   Dim design = DesignPanel()
+                   design.TxtPileCutoff.Text = "2"
+                   design.TxtFactoredLoad.Text = "abc"
+                   design.TxtResistance.Text = "0.5"
+                   Ui.Find(Of Button)(design, "btnGraphPileLength").PerformClick()
+                   Assert.Contains("both Factored Load and Resistance Factor", Ui.Messages.Last())
+                   design.TxtResistance.Text = "1.5"
+                   Assert.Contains("Resistance Factor must be greater than zero", Ui.Messages.Last())
+                   Assert.Equal("", design.TxtResistance.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CapacityComesFromThePileLength()
+        Ui.Run(Sub()
+                   Dim design = DesignPanel()
+                   design.TxtPileCutoff.Text = "2"
+                   design.TxtResistance.Text = "0.5"
+                   design.TxtFactoredLoad.Text = "100"
+                   Ui.Find(Of Button)(design, "btnGraphPileLength").PerformClick()
+                   design.TxtCutoff.Text = "30"
+                   Ui.Find(Of Button)(design, "btnGraphPileLoad").PerformClick()
+                   Assert.Equal("-28|28|28", String.Join("|", design.TxtTipElev.Text, design.TxtPenetrationDatum.Text, design.TxtGrade.Text))
+                   ' -28 ft lies between two increments; each capacity is interpolated between them.
+                   Dim i As Integer = Enumerable.Range(1, NumOfIncr - 1).First(Function(k) Elev(k) < -28)
+                   Dim share As Double = (-28 - Elev(i - 1)) / (Elev(i) - Elev(i - 1))
+                   Dim at = Function(values As Single()) Math.Round(values(i - 1) + share * (values(i) - values(i - 1)), 2)
+                   Assert.Equal(at(LongTermScour.LCPC_Ult_lt), CDbl(design.TxtUltimate.Text), 1)
+                   Assert.Equal(at(ShortTermCasing.LCPC_Ult_sc), CDbl(design.TxtPrebore.Text), 1)
+                   Assert.Equal(at(Nobore.LCPC_Ult), CDbl(design.TxtNobore.Text), 1)
                End Sub)
     End Sub
 End Class

@@ -48,14 +48,19 @@ Friend Module Flow
     End Function
 
     ''' <summary>Goes on to FrmDesignPile with LCPC and Schmertmann checked and calculates the capacity curves.</summary>
-    Function Designed() As FrmDesignPile
+    Function Designed(Optional graphing As Integer = 0) As FrmDesignPile
         Plotted().btnNext.PerformClick()
         Dim design = Ui.Shown(Of FrmDesignPile)()
         design.chbxLCPC.Checked = True
         design.chbxSchmert.Checked = True
-        design.cmbxGraphing.Items.Add("Rult Design(all Rult graphed up To 8 methods design scour)")
-        design.cmbxGraphing.SelectedIndex = design.cmbxGraphing.Items.Count - 1
-        Ui.Find(Of Button)(design, "cmdPileDesign").PerformClick()
+        Calculate(design, graphing)
         Return design
     End Function
+
+    ''' <summary>Picks a graphing display from the list a click builds, then Calculate Capacity Curves.</summary>
+    Sub Calculate(design As FrmDesignPile, graphing As Integer)
+        Ui.MouseClick(design.cmbxGraphing)
+        design.cmbxGraphing.SelectedIndex = graphing
+        Ui.Find(Of Button)(design, "cmdPileDesign").PerformClick()
+    End Sub
 End Module

@@ -119,6 +119,11 @@ Public Module Ui
         Return CType(form.Controls.Find(name, True).First(), T)
     End Function
 
+    ''' <summary>Clicks a control with the mouse, for handlers of MouseClick.</summary>
+    Public Sub MouseClick(target As Control)
+        GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+    End Sub
+
     ''' <summary>Clicks a link label as the user does.</summary>
     Public Sub ClickLink(form As Form, name As String)
         Dim link = Find(Of LinkLabel)(form, name)
