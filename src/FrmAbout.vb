@@ -10,7 +10,9 @@ Friend Class FrmAbout
     End Sub
 
 	Private Sub cmdExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdExit.Click
-		Me.Dispose()
+		' Closed before it is disposed: under Mono, a modal form disposed first leaves its owner
+		' disabled.
 		Me.Close()
+		Me.Dispose()
 	End Sub
 End Class

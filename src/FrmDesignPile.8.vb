@@ -245,6 +245,7 @@ Partial Public Class FrmDesignPile
     Public Sub NumericUpDown1_Leave(sender As Object, e As EventArgs) Handles _
     NumericUpDown1.ValueChanged, NumericUpDown1.Enter, NumericUpDown1.Leave
         SizeChoice = NumericUpDown1.Value
+        If Units = 1 Then Diam = SizeChoice / 12.0 Else Diam = SizeChoice / 12.0 * 0.3048
         If Chart2.Visible = True Then
             CalculateMethods()
         End If

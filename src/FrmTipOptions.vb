@@ -32,15 +32,15 @@ L0:
 
         ' Same TipOpt value the Back button sets.
         TipOpt = 3
-        Dispose()
         Me.Close()
+        Dispose()
     End Sub
 
     Private Sub CmdBack_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdBack.Click
 
         TipOpt = 3
-        Dispose()
         Me.Close()
+        Dispose()
 
     End Sub
 
@@ -64,8 +64,9 @@ L0:
             TipEntry = TxtTipEntry.Text
         End If
 lOpt:
-        Dispose()
+        ' Closed before it is disposed, so the owner form is enabled again under Mono.
         Me.Close()
+        Dispose()
     End Sub
     Private Sub Tip_Option_2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tip_Option_2.CheckedChanged
         TxtTipEntry.Enabled = True

@@ -41,9 +41,9 @@ Partial Public Class FrmDesignPile
             Exit Sub
 
         End If
-        ' The minimum penetration depends on the pile size read from the combo text: 24 or more
-        ' gives 25, anything smaller gives 20. The combo text must convert to a number.
-        If CSng(cmbPileSize.Text) >= 24 Then
+        ' The minimum penetration depends on the pile size: 24 or more gives 25, anything smaller
+        ' gives 20.
+        If SizeChoice >= 24 Then
             TxtMinScourPenetration.Text = 25
         Else
             TxtMinScourPenetration.Text = 20

@@ -83,4 +83,69 @@ Public Class DesignTests
                    Assert.Equal(at(Nobore.LCPC_Ult), CDbl(design.TxtNobore.Text), 1)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub PileShapeAndSizeReachTheCalculation()
+        Ui.Run(Sub()
+                   Dim design = Flow.Designed()
+                   Assert.Equal(Math.Sqrt(4 * (14 / 12.0) ^ 2 * 7 / 22), design.EqDiam, 4)
+                   design.cmbPileShape.SelectedIndex = 1
+                   Assert.Equal({3.0F, CSng(3 * 3.14159265)}, {design.EqDiam, design.Perimeter})
+                   design.cmbPileSize.SelectedItem = "User Defined"
+                   design.NumericUpDown1.Value = 30
+                   Assert.Equal({30.0F, 2.5F}, {design.SizeChoice, design.EqDiam})
+                   Assert.Equal(2.5F, Declarations.EqDiam)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UserDefinedSizeSetsTheMinimumPenetration()
+        Ui.Run(Sub()
+                   Dim design = DesignPanel()
+                   design.btnSwitch.PerformClick()
+                   design.cmbPileSize.SelectedItem = "User Defined"
+                   design.NumericUpDown1.Value = 30
+                   design.btnSwitch.PerformClick()
+                   design.cmbxDesign.SelectedItem = "LCPC_Design"
+                   design.TxtPileCutoff.Text = "2"
+                   design.TxtResistance.Text = "0.5"
+                   design.TxtFactoredLoad.Text = "100"
+                   Ui.Find(Of Button)(design, "btnGraphPileLength").PerformClick()
+                   Assert.Equal("25|-29", design.TxtMinScourPenetration.Text & "|" & design.TxtMinTipScour.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TipOptionsFillTheDepthsBelowTheSounding()
+        Ui.Run(Sub()
+                   Dim design = Flow.Designed()
+                   Dim last As Single = QTipT(NumOfIncr)
+                   Dim choose = Sub(optionName As String, entry As String)
+                                    Ui.OnModal = Sub(f)
+                                                     Ui.Find(Of RadioButton)(f, optionName).PerformClick()
+                                                     Ui.Find(Of TextBox)(f, "TxtTipEntry").Text = entry
+                                                     Ui.Find(Of Button)(f, "CmdNext").PerformClick()
+                                                 End Sub
+                                    Ui.ClickLink(design, "LinkLabel2")
+                                    Flow.Calculate(design, 0)
+                                End Sub
+                   choose("Tip_Option_1", "")
+                   Assert.Equal(last, QTipT(NumTot))
+                   choose("Tip_Option_2", "150")
+                   Assert.Equal(150.0F, QTipT(NumTot))
+                   choose("Tip_Option_0", "")
+                   Dim deep = Enumerable.Range(1, NumOfIncr).Where(Function(i) D(i) > D(NumOfIncr) - 4 * EqDiam)
+                   Assert.Equal(deep.Average(Function(i) QTip(i)), QTipT(NumTot), 3)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SelectedMethodsAreAveraged()
+        Ui.Run(Sub()
+                   Dim design = Flow.Designed()
+                   Assert.Equal("LCPC,Schmertmann", design.SelectedMethods)
+                   Assert.Equal((LongTermScour.LCPC_Ult_lt(100) + LongTermScour.Schmert_Ult_lt(100)) / 2, SelectedAvg_Ult_Design(100), 3)
+                   Assert.Equal((Nobore.LCPC_Tip(100) + Nobore.Schmert_Tip(100)) / 2, SelectedAvg_Tip(100), 3)
+               End Sub)
+    End Sub
 End Class

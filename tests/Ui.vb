@@ -2,6 +2,9 @@ Imports System.Collections.Concurrent
 Imports System.Reflection
 Imports System.Threading
 
+' The tests share one thread of forms, so they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Runs every test's forms on one thread, since the program keeps its default form instances per
 ''' thread, and answers the message boxes and dialogs that would otherwise wait for a user.
@@ -31,18 +34,17 @@ Public Module Ui
             worker.Start()
         End If
         Dim failure As Exception = Nothing
-        Using done As New ManualResetEventSlim
-            work.Add(Sub()
-                         Try
-                             Messages.Clear()
-                             action()
-                         Catch ex As Exception
-                             failure = ex
-                         End Try
-                         done.Set()
-                     End Sub)
-            done.Wait()
-        End Using
+        Dim done As New ManualResetEventSlim
+        work.Add(Sub()
+                     Try
+                         Messages.Clear()
+                         action()
+                     Catch ex As Exception
+                         failure = ex
+                     End Try
+                     done.Set()
+                 End Sub)
+        If Not done.Wait(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("The forms did not finish: " & String.Join(", ", Messages))
         OnModal = Nothing
         Answers.Clear()
         ' Each test starts from closed forms, as a new start of the program would.
@@ -72,10 +74,13 @@ Public Module Ui
             If name = "MessageBoxForm" Then
                 seen.Add(form)
                 Messages.Add(CStr(Field(form, "msgbox_text")))
-                form.DialogResult = If(Answers.Count > 0, CType(Answers.Dequeue(), DialogResult), DialogResult.OK)
+                Dim answer As DialogResult = If(Answers.Count > 0, CType(Answers.Dequeue(), DialogResult), DialogResult.OK)
+                form.BeginInvoke(Sub() form.DialogResult = answer)
             ElseIf form.GetType().Assembly Is GetType(FrmOpen).Assembly AndAlso OnModal IsNot Nothing Then
                 seen.Add(form)
-                OnModal(form)
+                ' Run outside the timer's tick, so message boxes that the form raises are answered too.
+                Dim handler = OnModal
+                form.BeginInvoke(Sub() handler(form))
             ElseIf form.GetType().FullName = "System.Windows.Forms.CommonDialog+DialogForm" Then
                 seen.Add(form)
                 Dim path As Object = If(Answers.Count > 0, Answers.Dequeue(), Nothing)
