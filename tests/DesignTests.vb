@@ -148,4 +148,54 @@ Public Class DesignTests
                    Assert.Equal((Nobore.LCPC_Tip(100) + Nobore.Schmert_Tip(100)) / 2, SelectedAvg_Tip(100), 3)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub SoilChartSwitchToggleAndScourPanel()
+        Ui.Run(Sub()
+                   Dim design = Flow.Designed()
+                   design.cboClassification.SelectedItem = "Robertson 2010"
+                   Assert.True(design.Chart5.Visible And Not design.Chart4.Visible)
+                   design.cboClassification.SelectedItem = "Zhang & Tumay 1999"
+                   Assert.True(design.Chart4.Visible And Not design.Chart5.Visible)
+                   Ui.ClickLink(design, "LinkLabel1")
+                   Assert.True(design.pnlCases.Visible)
+                   Ui.ClickLink(design, "lnklblClose")
+                   Assert.False(design.pnlCases.Visible)
+                   design.btnToggle.PerformClick()
+                   Dim axis As Axis = design.Chart2.ChartAreas(0).AxisY
+                   Assert.Equal(" Depth (ft.)", axis.Title)
+                   Assert.True(axis.IsReversed)
+                   Assert.False(design.TxtElevation.Enabled)
+                   design.btnToggle.PerformClick()
+                   Assert.Equal(" Elevation (ft.)", axis.Title)
+                   ' A zoom brings the Y labels button, which labels every foot.
+                   axis.ScaleView.Zoom(-20, -10)
+                   design.Chart2.Refresh()
+                   Assert.True(design.btnAxislabels.Visible)
+                   design.btnAxislabels.PerformClick()
+                   Assert.Equal(1.0, axis.Interval)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BackToInputThenASecondDeeperSoundingDesigns()
+        Ui.Run(Sub()
+                   Dim design = Flow.Designed()
+                   Ui.Find(Of Button)(design, "btnInput").PerformClick()
+                   Dim form = Ui.Shown(Of FrmOpen)()
+                   Assert.True(form.Visible)
+                   Assert.Equal("0|-2|-4|-5", String.Join("|", form.TxtElevation.Text, form.TxtWaterTable.Text, form.TxtChannelScourElev.Text, form.TxtLocalScour.Text))
+                   Dim deeper = {"Deeper sounding", "Depth,Tip,Sleeve"}.Concat(Enumerable.Range(1, 300).Select(Function(i) $"{i * 0.2:0.00},{If(i < 40, 12, 150)},{If(i < 40, 0.55, 1.2)}")).ToArray()
+                   form.RadioStandard.Checked = True
+                   Flow.Open(Ui.DataFile("deeper.csv", deeper), "2")
+                   form.CmdPlot.PerformClick()
+                   Ui.Shown(Of FrmPlotData).btnNext.PerformClick()
+                   design = Ui.Shown(Of FrmDesignPile)()
+                   design.chbxLCPC.Checked = True
+                   Flow.Calculate(design, 0)
+                   Assert.Equal(182S, NumOfIncr)
+                   Assert.Equal(NumOfIncr + 1, Nobore.LCPC_Ult.Length)
+                   Assert.True(Nobore.LCPC_Ult(NumOfIncr - 1) > 0)
+               End Sub)
+    End Sub
 End Class
