@@ -33,9 +33,8 @@ Partial Public Class FrmDesignPile
         ' The reading arrays are read from index 1 through NumOfIncr, so index 0 is never written.
         ' If NumOfIncr is below 1, the section has a header and no rows.
         For N = 1 To NumOfIncr
-            ' D, QTIP, FS and FrmPlotData.ratio must all hold at least NumOfIncr entries with the
-            ' same indexing.
-            PrintLine(FileNum, D(N), ",", QTIP(N), ",", FS(N), ",", FrmPlotData.ratio(N))
+            ' RF holds the friction ratio of the same increment as D, QTIP and FS.
+            PrintLine(FileNum, D(N), ",", QTIP(N), ",", FS(N), ",", RF(N))
         Next
 
         PrintLine(FileNum)

@@ -35,7 +35,7 @@ Partial Public Class FrmDesignPile
 		For N = 1 To (NumOfIncr)
 			' The reading arrays are indexed from 1 to NumOfIncr. Index 0 is never written to the
 			' report.
-			PrintLine(FileNum, D(N), TAB, QTip(N), TAB, FS(N), FrmPlotData.ratio(N))
+			PrintLine(FileNum, D(N), TAB, QTip(N), TAB, FS(N), RF(N))
 		Next N
 		PrintLine(FileNum)
 		PrintLine(FileNum)
