@@ -113,7 +113,7 @@ Partial Public Class FrmBent
                 ' produce duplicate column names in dtAllBents. Distinct over all rows must keep
                 ' the full row count, so any repeated bent number fails; the check runs again for
                 ' each row.
-                Dim allBentNumsList As List(Of String) = (From x In gvBent.Rows.Cast(Of DataGridViewRow)() Select BentNumber = x.Cells("BentNumber").Value.ToString()).Distinct().ToList()   'code to ensure bent numbers are unique
+                Dim allBentNumsList As List(Of String) = (From x In gvBent.Rows.Cast(Of DataGridViewRow)() Select CStr(x.Cells("BentNumber").Value)).Distinct().ToList()   'code to ensure bent numbers are unique
                 If allBentNumsList.Count = gvBent.Rows.Count Then
                 Else
                     MsgBox(" Each Bent Number must be unique. ", vbCritical, " Data Entry Message")

@@ -66,33 +66,48 @@ Namespace Microsoft.Office.Interop.Excel
         Inherits _Workbook
     End Class
 
+    ''' <summary>The sheets of a workbook, numbered from 1 as in Excel.</summary>
     Public Class Sheets
-        Inherits List(Of Worksheet)
+        Implements IEnumerable(Of Worksheet)
 
+        Private ReadOnly list As New List(Of Worksheet)
         Friend ActiveOne As Worksheet
 
-        ''' <summary>Sheets are numbered from 1, as in Excel.</summary>
-        Default Public Overloads ReadOnly Property Item(index As Object) As Worksheet
+        Public ReadOnly Property Count As Integer
             Get
-                If TypeOf index Is String Then Return Me.First(Function(s) s.Name = CStr(index))
-                Return MyBase.Item(CInt(index) - 1)
+                Return list.Count
+            End Get
+        End Property
+
+        Default Public ReadOnly Property Item(index As Object) As Worksheet
+            Get
+                If TypeOf index Is String Then Return list.First(Function(s) s.Name = CStr(index))
+                Return list(CInt(index) - 1)
             End Get
         End Property
 
         ''' <summary>Adds a sheet after the one given, or at the front when none is given.</summary>
-        Public Overloads Function Add(Optional Before As Object = Nothing, Optional After As Object = Nothing,
-                                      Optional Count As Object = Nothing, Optional Type As Object = Nothing) As Worksheet
-            Dim n As Integer = MyBase.Count + 1
-            Do While Exists(Function(s) s.Name = "Sheet" & n)
+        Public Function Add(Optional Before As Object = Nothing, Optional After As Object = Nothing,
+                            Optional Count As Object = Nothing, Optional Type As Object = Nothing) As Worksheet
+            Dim n As Integer = list.Count + 1
+            Do While list.Exists(Function(s) s.Name = "Sheet" & n)
                 n += 1
             Loop
             Dim sheet As New Worksheet(Me) With {.Name = "Sheet" & n}
             Dim place As Integer = 0
-            If TypeOf After Is Worksheet Then place = IndexOf(After) + 1
-            If TypeOf Before Is Worksheet Then place = IndexOf(Before)
-            Insert(place, sheet)
+            If TypeOf After Is Worksheet Then place = list.IndexOf(After) + 1
+            If TypeOf Before Is Worksheet Then place = list.IndexOf(Before)
+            list.Insert(place, sheet)
             ActiveOne = sheet
             Return sheet
+        End Function
+
+        Public Function GetEnumerator() As IEnumerator(Of Worksheet) Implements IEnumerable(Of Worksheet).GetEnumerator
+            Return list.GetEnumerator()
+        End Function
+
+        Private Function GetEnumeratorUntyped() As IEnumerator Implements IEnumerable.GetEnumerator
+            Return list.GetEnumerator()
         End Function
     End Class
 

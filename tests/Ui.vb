@@ -74,7 +74,7 @@ Public Module Ui
             If name = "MessageBoxForm" Then
                 seen.Add(form)
                 Messages.Add(CStr(Field(form, "msgbox_text")))
-                Dim answer As DialogResult = If(Answers.Count > 0, CType(Answers.Dequeue(), DialogResult), DialogResult.OK)
+                Dim answer As DialogResult = If(Answers.Count > 0 AndAlso TypeOf Answers.Peek() Is DialogResult, CType(Answers.Dequeue(), DialogResult), DialogResult.OK)
                 form.BeginInvoke(Sub() form.DialogResult = answer)
             ElseIf form.GetType().Assembly Is GetType(FrmOpen).Assembly AndAlso OnModal IsNot Nothing Then
                 seen.Add(form)
