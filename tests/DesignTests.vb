@@ -198,4 +198,18 @@ Public Class DesignTests
                    Assert.True(Nobore.LCPC_Ult(NumOfIncr - 1) > 0)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub LcpcTipAndCombinedMatchAHandCalculation()
+        Ui.Run(Sub()
+                   Flow.Designed()
+                   ' At 32 ft the pile tip window of 1.5 widths each way lies in the uniform 180 tsf sand.
+                   Dim k As Integer = 98
+                   Dim sand As Double = gp_sm(k) / 100, clay As Double = (sc_ml(k) + cl_ch(k)) / 100
+                   Assert.Equal(180 * (0.375 * sand + 0.6 * clay) * (14 / 12.0) ^ 2, LCPC.LCPC_Tip(k), 2)
+                   Dim product As Double = LCPC.LCPC_Ult(k) ^ 0.147 * Modified_Schmertmann.ModSchmert_Ult(k) ^ 0.159 * DeRuiter.DeRuiter_Ult(k) ^ 0.174 *
+                                           Philipponnat.Philipponnat_Ult(k) ^ 0.188 * Probabilistic.Probabilistic_Ult(k) ^ 0.163 * ERTC3.ERTC3_Ult(k) ^ 0.17
+                   Assert.Equal(0.994 * product, Combined.Combined_Ult(k), 2)
+               End Sub)
+    End Sub
 End Class
