@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports System.Windows.Forms.DataVisualization.Charting
 
 ''' <summary>FrmPlotData: the plots, the depth/elevation toggle, zoom, project information and the way back.</summary>
@@ -43,10 +44,19 @@ Public Class PlotTests
     Public Sub ZoomAllMakesTheOtherChartsFollowAndZoomOutResets()
         Ui.Run(Sub()
                    Dim plot = Flow.Plotted()
-                   plot.Chart1.ChartAreas(0).AxisY.ScaleView.Zoom(-12, -2)
+                   ' The user drags over the tip chart from elevation -2 down to -12.
+                   Dim tip = plot.Chart1, area = tip.ChartAreas(0)
+                   tip.Refresh()
+                   Dim drag = Sub(name As String, elevation As Double, tipValue As Double)
+                                  Dim at As New MouseEventArgs(MouseButtons.Left, 1, CInt(area.AxisX.ValueToPixelPosition(tipValue)), CInt(area.AxisY.ValueToPixelPosition(elevation)), 0)
+                                  GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tip, {at})
+                              End Sub
+                   drag("OnMouseDown", -2, 10)
+                   drag("OnMouseUp", -12, 150)
+                   Assert.Equal({-12.0, -2.0}, {area.AxisY.ScaleView.ViewMinimum, area.AxisY.ScaleView.ViewMaximum}.Select(Function(v) Math.Round(v)))
                    plot.btnZoom.PerformClick()
                    Dim sleeve As Axis = plot.Chart2.ChartAreas(0).AxisY
-                   Assert.Equal({-12.0, -2.0}, {sleeve.ScaleView.ViewMinimum, sleeve.ScaleView.ViewMaximum})
+                   Assert.Equal({area.AxisY.ScaleView.ViewMinimum, area.AxisY.ScaleView.ViewMaximum}, {sleeve.ScaleView.ViewMinimum, sleeve.ScaleView.ViewMaximum})
                    Assert.Equal({0.55, 0.9}, {plot.Chart2.ChartAreas(0).AxisX.ScaleView.ViewMinimum, plot.Chart2.ChartAreas(0).AxisX.ScaleView.ViewMaximum})
                    Assert.Equal("Zoom Out", plot.btnZoom.Text)
                    plot.btnZoom.PerformClick()
