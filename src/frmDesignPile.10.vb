@@ -154,9 +154,9 @@ Partial Public Class FrmDesignPile
                                 ' equals the required resistance, between rows i and i - 1.
                                 ' Example: load 400, row i 420, row i - 1 380, Elev 50 at row i
                                 ' and 52 at row i - 1. (400 - 420) / (380 - 420) = 0.5, times
-                                ' (52 - 50) = 1, plus 50 gives 51.00. The text box string and the cell objects are
-                                ' combined by late-bound arithmetic, so both must convert to
-                                ' numbers.
+                                ' (52 - 50) = 1, plus 50 gives 51.00. The text box string and
+                                ' the cell objects are combined by late-bound arithmetic, so
+                                ' both must convert to numbers.
                                 TxtMinTipCap.Text = Math.Round((((TxtPileLoad.Text - dat.Rows(i)("LCPC_Ult")) / (dat.Rows(i - 1)("LCPC_Ult") - dat.Rows(i)("LCPC_Ult"))) * (dat.Rows(i - 1)("Elev") - dat.Rows(i)("Elev"))) + dat.Rows(i)("Elev"), 2)
                                 Exit For
                             End If
