@@ -5,19 +5,25 @@ Public Class ImportTests
         Return Ui.DataFile(name, {"Depth,Tip,Sleeve,A,B"}.Concat(Enumerable.Range(1, 20).Select(Function(d) $"{d},{10 * d},{0.1 * d},{1.5 * d},{2.5 * d}")).ToArray())
     End Function
 
+    ''' <summary>Piezocone with the pore pressure order picked on FrmPorePressureChoice, then the file opened.</summary>
+    Private Shared Function OpenPiezocone(order As String) As FrmOpen
+        Ui.OnModal = Sub(f)
+                         Ui.Find(Of RadioButton)(f, "Radio" & order).Checked = True
+                         Ui.Find(Of Button)(f, "CmdNext").PerformClick()
+                     End Sub
+        Dim form = Ui.Shown(Of FrmOpen)()
+        form.Show()
+        form.RadioPiezocone.Checked = True
+        Flow.Open(Piezocone("piezo.csv"), "1")
+        Return form
+    End Function
+
     <Fact>
     Public Sub PiezoconeColumnsFollowTheChosenOrder()
         For Each order In {"U2", "U1", "U2U1", "U1U2"}
             Dim chosen As String = order
             Ui.Run(Sub()
-                       Ui.OnModal = Sub(f)
-                                        Ui.Find(Of RadioButton)(f, "Radio" & chosen).Checked = True
-                                        Ui.Find(Of Button)(f, "CmdNext").PerformClick()
-                                    End Sub
-                       Dim form = Ui.Shown(Of FrmOpen)()
-                       form.Show()
-                       form.RadioPiezocone.Checked = True
-                       Flow.Open(Piezocone("piezo.csv"), "1")
+                       OpenPiezocone(chosen)
                        Dim first As Single() = If(chosen.StartsWith("U2"), u2, u1)
                        Dim second As Single() = If(chosen.StartsWith("U2"), u1, u2)
                        Assert.Equal(6.0F, first(3))
@@ -29,14 +35,7 @@ Public Class ImportTests
     <Fact>
     Public Sub PiezoconeTipIsCorrectedWithTheNetAreaRatioWhenPlotted()
         Ui.Run(Sub()
-                   Ui.OnModal = Sub(f)
-                                    Ui.Find(Of RadioButton)(f, "RadioU2").Checked = True
-                                    Ui.Find(Of Button)(f, "CmdNext").PerformClick()
-                                End Sub
-                   Dim form = Ui.Shown(Of FrmOpen)()
-                   form.Show()
-                   form.RadioPiezocone.Checked = True
-                   Flow.Open(Piezocone("piezo.csv"), "1")
+                   Dim form = OpenPiezocone("U2")
                    form.TxtNetAreaRatio.Text = "0.8"
                    Flow.Elevations()
                    form.CmdPlot.PerformClick()
@@ -47,14 +46,7 @@ Public Class ImportTests
     <Fact>
     Public Sub NetAreaRatioOutsideTenthToOneIsRefused()
         Ui.Run(Sub()
-                   Ui.OnModal = Sub(f)
-                                    Ui.Find(Of RadioButton)(f, "RadioU1").Checked = True
-                                    Ui.Find(Of Button)(f, "CmdNext").PerformClick()
-                                End Sub
-                   Dim form = Ui.Shown(Of FrmOpen)()
-                   form.Show()
-                   form.RadioPiezocone.Checked = True
-                   Flow.Open(Piezocone("piezo.csv"), "1")
+                   Dim form = OpenPiezocone("U1")
                    form.TxtNetAreaRatio.Text = "0.05"
                    Flow.Elevations()
                    form.CmdPlot.PerformClick()
