@@ -32,10 +32,7 @@ Public Class BentTests
                    Dim design = Flow.Designed()
                    design.btnSwitch.PerformClick()
                    design.cmbxDesign.SelectedItem = "LCPC_Design"
-                   design.TxtPileCutoff.Text = "2"
-                   design.TxtResistance.Text = "0.5"
-                   design.TxtFactoredLoad.Text = "100"
-                   Ui.Find(Of Button)(design, "btnGraphPileLength").PerformClick()
+                   Flow.PileLength(design, "100")
                    designTip = design.TxtMinTipCap.Text
                    Dim bent = Batch(design)
                    Assert.False(Ui.Shown(Of FrmDesignPile).Visible)

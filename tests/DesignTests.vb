@@ -32,10 +32,7 @@ Public Class DesignTests
     Public Sub PileLengthComesFromTheFactoredLoad()
         Ui.Run(Sub()
                    Dim design = DesignPanel()
-                   design.TxtPileCutoff.Text = "2"
-                   design.TxtResistance.Text = "0.5"
-                   design.TxtFactoredLoad.Text = "100"
-                   Ui.Find(Of Button)(design, "btnGraphPileLength").PerformClick()
+                   Flow.PileLength(design, "100")
                    Assert.Equal("200|20|-24|26", String.Join("|", design.TxtPileLoad.Text, design.TxtMinScourPenetration.Text, design.TxtMinTipScour.Text, design.txtPileLengthforScour.Text))
                    ' The tip for capacity lies between the two increments whose design capacities bracket 200 tons.
                    Dim below As Integer = Enumerable.Range(1, NumOfIncr - 1).Last(Function(i) LongTermScour.LCPC_Ult_lt(i - 1) < 200 AndAlso LongTermScour.LCPC_Ult_lt(i) > 200)
@@ -67,10 +64,7 @@ Public Class DesignTests
     Public Sub CapacityComesFromThePileLength()
         Ui.Run(Sub()
                    Dim design = DesignPanel()
-                   design.TxtPileCutoff.Text = "2"
-                   design.TxtResistance.Text = "0.5"
-                   design.TxtFactoredLoad.Text = "100"
-                   Ui.Find(Of Button)(design, "btnGraphPileLength").PerformClick()
+                   Flow.PileLength(design, "100")
                    design.TxtCutoff.Text = "30"
                    Ui.Find(Of Button)(design, "btnGraphPileLoad").PerformClick()
                    Assert.Equal("-28|28|28", String.Join("|", design.TxtTipElev.Text, design.TxtPenetrationDatum.Text, design.TxtGrade.Text))
@@ -107,10 +101,7 @@ Public Class DesignTests
                    design.NumericUpDown1.Value = 30
                    design.btnSwitch.PerformClick()
                    design.cmbxDesign.SelectedItem = "LCPC_Design"
-                   design.TxtPileCutoff.Text = "2"
-                   design.TxtResistance.Text = "0.5"
-                   design.TxtFactoredLoad.Text = "100"
-                   Ui.Find(Of Button)(design, "btnGraphPileLength").PerformClick()
+                   Flow.PileLength(design, "100")
                    Assert.Equal("25|-29", design.TxtMinScourPenetration.Text & "|" & design.TxtMinTipScour.Text)
                End Sub)
     End Sub

@@ -63,4 +63,12 @@ Friend Module Flow
         design.cmbxGraphing.SelectedIndex = graphing
         Ui.Find(Of Button)(design, "cmdPileDesign").PerformClick()
     End Sub
+
+    ''' <summary>Pile Design Parameters: cutoff 2 ft, resistance factor 0.5 and the factored load, then Calculate.</summary>
+    Sub PileLength(design As FrmDesignPile, load As String)
+        design.TxtPileCutoff.Text = "2"
+        design.TxtResistance.Text = "0.5"
+        design.TxtFactoredLoad.Text = load
+        Ui.Find(Of Button)(design, "btnGraphPileLength").PerformClick()
+    End Sub
 End Module
