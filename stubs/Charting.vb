@@ -92,7 +92,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     ''' <summary>Base of the elements that the collections find by name.</summary>
     Public MustInherit Class ChartNamedElement
         Public Property Name As String = ""
-        Public Property Tag As Object
     End Class
 
     ''' <summary>A list of chart elements reached by index or by name.</summary>
@@ -107,15 +106,12 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Me.prefix = prefix
         End Sub
 
-        Default Public Overloads Property Item(name As String) As T
+        Default Public Overloads ReadOnly Property Item(name As String) As T
             Get
                 Dim found As T = FindByName(name)
                 If found Is Nothing Then Throw New ArgumentException("No element named '" & name & "'.")
                 Return found
             End Get
-            Set(value As T)
-                Me(IndexOf(name)) = value
-            End Set
         End Property
 
         Public Function FindByName(name As String) As T
@@ -208,8 +204,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property LegendItemOrder As LegendItemOrder
         Public Property Font As Font
         Public Property BackColor As Color
-        Public Property ForeColor As Color
-        Public Property Title As String = ""
         Public Property IsTextAutoFit As Boolean = True
         Public Property BorderColor As Color
         Public Property BorderWidth As Integer = 1
@@ -225,11 +219,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property YValues As Double() = {0}
         Public Property Color As Color = Color.Empty
         Public Property AxisLabel As String = ""
-        Public Property Label As String = ""
-        Public Property ToolTip As String = ""
-        Public Property MarkerStyle As MarkerStyle
-        Public Property MarkerSize As Integer
-        Public Property IsEmpty As Boolean
 
         Public Sub New()
         End Sub
@@ -254,10 +243,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Return Count - 1
         End Function
 
-        Public Function AddY(ParamArray yValue As Object()) As Integer
-            Return AddXY(Count + 1, yValue)
-        End Function
-
         ''' <summary>Replaces the points with one point for each X value and its Y values.</summary>
         Public Sub DataBindXY(xValue As IEnumerable, ParamArray yValues As IEnumerable())
             Clear()
@@ -269,18 +254,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                     .YValues = ys.Select(Function(column) If(index < column.Count, ToDouble(column(index)), 0)).ToArray()})
             Next
         End Sub
-
-        Public Function FindMaxByValue(Optional valueName As String = "Y") As DataPoint
-            If Count = 0 Then Return Nothing
-            If valueName = "X" Then Return Me.OrderByDescending(Function(p) p.XValue).First()
-            Return Me.OrderByDescending(Function(p) p.YValues(0)).First()
-        End Function
-
-        Public Function FindMinByValue(Optional valueName As String = "Y") As DataPoint
-            If Count = 0 Then Return Nothing
-            If valueName = "X" Then Return Me.OrderBy(Function(p) p.XValue).First()
-            Return Me.OrderBy(Function(p) p.YValues(0)).First()
-        End Function
 
         Protected Overrides Sub InsertItem(index As Integer, item As DataPoint)
             MyBase.InsertItem(index, item)
@@ -326,8 +299,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property Legend As String = ""
         Public Property LegendText As String = ""
         Public Property IsVisibleInLegend As Boolean = True
-        Public Property IsValueShownAsLabel As Boolean
-        Public Property LabelForeColor As Color
         Public Property MarkerBorderColor As Color = Color.Empty
         Public Property MarkerBorderWidth As Integer = 1
         Public Property MarkerColor As Color = Color.Empty
@@ -339,7 +310,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property YAxisType As AxisType
         Public Property XValueMember As String = ""
         Public Property YValueMembers As String = ""
-        Public Property YValuesPerPoint As Integer = 1
         Public Property LabelFormat As String = ""
 
         ''' <summary>True for the bar types, whose X axis runs up the chart.</summary>
@@ -354,25 +324,18 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property Enabled As Boolean = True
         Public Property Interval As Double
         Public Property LineColor As Color = Color.Black
-        Public Property LineDashStyle As ChartDashStyle = ChartDashStyle.Solid
         Public Property LineWidth As Integer = 1
     End Class
 
     Public Class TickMark
         Inherits Grid
-        Public Property Size As Single = 1
     End Class
 
     Public Class LabelStyle
-        Public Property Enabled As Boolean = True
         Public Property Format As String = ""
         Public Property ForeColor As Color = Color.Black
-        Public Property Font As Font
         Public Property Interval As Double
-        Public Property Angle As Integer
         Public Property IsEndLabelVisible As Boolean = True
-        Public Property IsStaggered As Boolean
-        Public Property TruncatedLabels As Boolean
     End Class
 
     Public Class CustomLabel
@@ -393,7 +356,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property Text As String = ""
         Public Property RowIndex As Integer
         Public Property ForeColor As Color = Color.Black
-        Public Property ToolTip As String = ""
         Public Property Axis As Axis
     End Class
 
@@ -415,10 +377,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     Public Class Cursor
         Public Property LineColor As Color = Color.Red
         Public Property LineWidth As Integer = 1
-        Public Property IsUserEnabled As Boolean
-        Public Property IsUserSelectionEnabled As Boolean
-        Public Property Interval As Double = 1
-        Public Property SelectionColor As Color = Color.LightGray
     End Class
 
     Public Class ElementPosition
@@ -449,9 +407,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Friend Sub New(axis As Axis)
             Me.axis = axis
         End Sub
-
-        Public Property Zoomable As Boolean = True
-        Public Property SmallScrollSize As Double
 
         Public ReadOnly Property IsZoomed As Boolean
             Get
@@ -511,15 +466,10 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property TitleForeColor As Color = Color.Black
         Public Property IsReversed As Boolean
         Public Property IsStartedFromZero As Boolean = True
-        Public Property IsLabelAutoFit As Boolean = True
-        Public Property IsMarginVisible As Boolean = True
         Public Property LabelAutoFitStyle As LabelAutoFitStyles
         Public Property LabelAutoFitMaxFontSize As Integer = 10
         Public Property LabelAutoFitMinFontSize As Integer = 6
         Public Property Enabled As AxisEnabled
-        Public Property LineColor As Color = Color.Black
-        Public Property LineWidth As Integer = 1
-        Public Property Crossing As Double = Double.NaN
 
         ''' <summary>The value set, or else the lower end of the data rounded down to the interval.</summary>
         Public Property Minimum As Double
@@ -617,9 +567,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 Return IsX = Area.IsHorizontal
             End Get
         End Property
-
-        Public Sub RoundAxisValues()
-        End Sub
     End Class
 
     Public Class ChartArea
@@ -628,8 +575,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Sub New()
             AxisX = New Axis(Me, True)
             AxisY = New Axis(Me, False)
-            AxisX2 = New Axis(Me, True)
-            AxisY2 = New Axis(Me, False)
         End Sub
 
         Public Sub New(name As String)
@@ -643,16 +588,11 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
         Public ReadOnly Property AxisX As Axis
         Public ReadOnly Property AxisY As Axis
-        Public ReadOnly Property AxisX2 As Axis
-        Public ReadOnly Property AxisY2 As Axis
         Public Property CursorX As New Cursor
         Public Property CursorY As New Cursor
-        Public Property Position As New ElementPosition
         Public Property InnerPlotPosition As New ElementPosition
         Public Property BackColor As Color = Color.White
         Public Property BorderColor As Color = Color.Black
-        Public Property BorderDashStyle As ChartDashStyle = ChartDashStyle.Solid
-        Public Property BorderWidth As Integer = 1
         Public Property Visible As Boolean = True
 
         Public Sub RecalculateAxesScale()
@@ -749,13 +689,9 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public ReadOnly Property Legends As LegendCollection
         Public ReadOnly Property Serializer As ChartSerializer
         Public Property BorderlineColor As Color
-        Public Property BorderlineDashStyle As ChartDashStyle
-        Public Property BorderlineWidth As Integer = 1
-        Public Property Palette As Integer
 
         Public Event Customize As EventHandler
         Public Event PostPaint As EventHandler(Of ChartPaintEventArgs)
-        Public Event PrePaint As EventHandler(Of ChartPaintEventArgs)
 
         ''' <summary>A table whose columns the series name in XValueMember and YValueMembers.</summary>
         Public Property DataSource As Object
@@ -809,7 +745,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             RaiseEvent Customize(Me, EventArgs.Empty)
             Dim g As Graphics = e.Graphics
             g.Clear(BackColor)
-            RaiseEvent PrePaint(Me, New ChartPaintEventArgs(Me, g))
             Dim areas = ChartAreas.Where(Function(a) a.Visible).ToList()
             For i As Integer = 0 To areas.Count - 1
                 Dim slot As New RectangleF(0, CSng(i * Height / areas.Count), Width, CSng(Height / areas.Count))
