@@ -7,7 +7,6 @@ Namespace Microsoft.Office.Interop.Excel
 
     Public Class _Application
         Public Property DisplayAlerts As Boolean = True
-        Public Property Visible As Boolean
         Public ReadOnly Property Workbooks As New Workbooks
 
         Public Sub Quit()

@@ -7,8 +7,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
     Public Module MSChartExtension
 
-        Private ReadOnly enabledCharts As New HashSet(Of Chart)
-
         ''' <summary>Removes every point of the series.</summary>
         <Extension>
         Public Sub ClearPoints(series As Series)
@@ -18,7 +16,8 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         ''' <summary>Lets the user zoom the chart's first area by dragging, and reset it from a right-click menu.</summary>
         <Extension>
         Public Sub EnableZoomAndPanControls(chart As Chart)
-            If Not enabledCharts.Add(chart) Then Exit Sub
+            ' The menu marks a chart whose controls are already on.
+            If chart.ContextMenuStrip IsNot Nothing Then Exit Sub
             Dim start As Point, dragging As Boolean
             Dim menu As New ContextMenuStrip()
             menu.Items.Add("Zoom Out", Nothing, Sub(sender, e) ZoomOut(chart))
