@@ -56,6 +56,15 @@ Public Class ImportTests
                End Sub)
     End Sub
 
+    ''' <summary>Picks a header format on FrmOpen and opens the file, answering Yes to reading the header.</summary>
+    Private Shared Function OpenWithHeader(format As Func(Of FrmOpen, RadioButton), file As String, titleLines As String) As FrmOpen
+        Dim form = Ui.Shown(Of FrmOpen)()
+        form.Show()
+        format(form).Checked = True
+        Flow.Open(file, titleLines, DialogResult.Yes)
+        Return form
+    End Function
+
     Friend Shared Function Fugro(Optional dataHeader As String = "Depth,Tip,Friction,Pore Pressure,A,B,C") As String
         Return Ui.DataFile("fugro.csv", "Fugro CPT", "Client,Acme Roads", "Operator J. Smith, crew 2", "Cone,C-77", "Location,Baton Rouge", "Job,Bridge 12",
                            "CPT,STA 10+00", "Test,2024-01-15", "", "", "", "", dataHeader, "ft,tsf,tsf,tsf,,,",
@@ -65,29 +74,13 @@ Public Class ImportTests
     <Fact>
     Public Sub FugroHeaderFillsStepOneAndDataIsRead()
         Ui.Run(Sub()
-                   Dim form = Ui.Shown(Of FrmOpen)()
-                   form.Show()
-                   form.RadioFugro.Checked = True
-                   Flow.Open(Fugro(), "14", DialogResult.Yes)
+                   Dim form = OpenWithHeader(Function(f) f.RadioFugro, Fugro(), "14")
                    Assert.Equal("Acme Roads|J. Smith, crew 2|C-77|Baton Rouge|Bridge 12|STA 10+00|2024-01-15",
                                 String.Join("|", form.TxtCompany.Text, form.TxtOperator.Text, form.TxtProbeSerial.Text, form.TxtLocation.Text, form.TxtTitle.Text, form.TxtStation.Text, form.TxtDate.Text))
                    Assert.Equal(3.0F, u2(1))
                    Assert.Equal(0.1F, TipReading(2))
                    Assert.Contains("Negative data values were replaced", Ui.Messages.Last())
                    Assert.True(form.CmdPlot.Enabled)
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub FugroWithAWrongHeaderLineIsReported()
-        Ui.Run(Sub()
-                   Dim form = Ui.Shown(Of FrmOpen)()
-                   form.Show()
-                   form.RadioFugro.Checked = True
-                   Flow.Open(Fugro("Depth,Friction,Tip,Pore Pressure"), "14", DialogResult.Yes)
-                   Assert.Equal(2, Ui.Messages.Count)
-                   Assert.Contains("order of the data columns appear to be incorrect", Ui.Messages(1))
-                   Assert.False(form.CmdPlot.Enabled)
                End Sub)
     End Sub
 
@@ -100,10 +93,7 @@ Public Class ImportTests
     <Fact>
     Public Sub VertekHeaderFillsStepOneAndDataIsRead()
         Ui.Run(Sub()
-                   Dim form = Ui.Shown(Of FrmOpen)()
-                   form.Show()
-                   form.RadioVertek.Checked = True
-                   Flow.Open(Vertek(), "22", DialogResult.Yes)
+                   Dim form = OpenWithHeader(Function(f) f.RadioVertek, Vertek(), "22")
                    Assert.Equal("CPT-4|J. Smith ,17|Bridge 12|Baton Rouge|none|2024-01-15|30.4|-91.1|Acme Roads|P-9",
                                 String.Join("|", form.TxtStation.Text, form.TxtOperator.Text, form.TxtTitle.Text, form.TxtLocation.Text, form.TxtComment.Text,
                                             form.TxtDate.Text, form.TxtLat.Text, form.TxtLon.Text, form.TxtCompany.Text, form.TxtProbeSerial.Text))
@@ -113,16 +103,17 @@ Public Class ImportTests
     End Sub
 
     <Fact>
-    Public Sub VertekWithAWrongHeaderLineIsReported()
-        Ui.Run(Sub()
-                   Dim form = Ui.Shown(Of FrmOpen)()
-                   form.Show()
-                   form.RadioVertek.Checked = True
-                   Flow.Open(Vertek("Depth,Tip,Sleeve,Pore Pressure"), "22", DialogResult.Yes)
-                   Assert.Equal(2, Ui.Messages.Count)
-                   Assert.Contains("order of the data columns appear to be incorrect", Ui.Messages(1))
-                   Assert.False(form.CmdPlot.Enabled)
-               End Sub)
+    Public Sub AWrongDataHeaderLineIsReported()
+        For Each wrong In {New With {.Format = CType(Function(f As FrmOpen) f.RadioFugro, Func(Of FrmOpen, RadioButton)), .File = Fugro("Depth,Friction,Tip,Pore Pressure"), .Lines = "14"},
+                           New With {.Format = CType(Function(f As FrmOpen) f.RadioVertek, Func(Of FrmOpen, RadioButton)), .File = Vertek("Depth,Tip,Sleeve,Pore Pressure"), .Lines = "22"}}
+            Dim file = wrong
+            Ui.Run(Sub()
+                       Dim form = OpenWithHeader(file.Format, file.File, file.Lines)
+                       Assert.Equal(2, Ui.Messages.Count)
+                       Assert.Contains("order of the data columns appear to be incorrect", Ui.Messages(1))
+                       Assert.False(form.CmdPlot.Enabled)
+                   End Sub)
+        Next
     End Sub
 
     <Fact>
