@@ -256,6 +256,9 @@ Partial Public Class FrmBent
             ' datBent is rebuilt for every bent. Without this reset, adding the "Depth" column a
             ' second time would throw a DuplicateNameException.
             datBent.Reset()
+            ProjGroundSurfElev = h.Cells(9).Value   ' this bent's own ground surface and local scour
+            ProjLocalScour = h.Cells(10).Value
+            If ProjGroundSurfElev < ProjLocalScour Then ProjGroundSurfElev = ProjLocalScour
             SizeChoice = h.Cells(2).Value
             If Units = 1 Then  ' for English units
                 ' SizeChoice is in inches. Example: 18 gives 1.5 ft in English units, and 1.5 ×

@@ -26,7 +26,7 @@ Public Class BentTests
         Dim book As String = Path.Combine(Path.GetTempPath(), "melvolor-tests", "bents.xlsx")
         File.Delete(book)
         Dim results As New List(Of String)
-        Dim designTip As String = Nothing
+        Dim designTip As String = Nothing, designCapacities As String = Nothing
         Ui.Run(Sub()
                    ' The same pile on FrmDesignPile's design panel, for comparison with bent 1.
                    Dim design = Flow.Designed()
@@ -34,11 +34,14 @@ Public Class BentTests
                    design.cmbxDesign.SelectedItem = "LCPC_Design"
                    Flow.PileLength(design, "100")
                    designTip = design.TxtMinTipCap.Text
+                   design.TxtCutoff.Text = CStr(2 - CDbl(designTip))
+                   Ui.Find(Of Button)(design, "btnGraphPileLoad").PerformClick()
+                   designCapacities = design.TxtPrebore.Text & "|" & design.TxtNobore.Text
                    Dim bent = Batch(design)
                    Assert.False(Ui.Shown(Of FrmDesignPile).Visible)
                    Fill(bent.gvBent.Rows(0), "1", "10+00", "14", "Square Concrete", "2", "0", "-5", "100", "0.5")
                    bent.gvBent.Rows.Add()
-                   Fill(bent.gvBent.Rows(1), "2", "11+00", "24", "Round Concrete", "2", "0", "-5", "150", "0.75")
+                   Fill(bent.gvBent.Rows(1), "2", "11+00", "24", "Round Concrete", "2", "-1", "-6", "150", "0.75")
                    Ui.Answers.Enqueue(book)
                    Ui.Find(Of Button)(bent, "cmdBent").PerformClick()
                    Assert.Contains("Excel Export Successful", Ui.Messages.Last())
@@ -52,6 +55,8 @@ Public Class BentTests
         Assert.All(results, Sub(r) Assert.DoesNotContain("||", r))
         Dim first As String() = results(0).Split("|"c)
         Assert.Equal({designTip, "200"}, {first(0), first(2)})
+        ' Bent 1 keeps its own ground and local scour, though bent 2's differ.
+        Assert.Equal(designCapacities, first(3) & "|" & first(4))
         Assert.Equal(Math.Ceiling(2 - CDbl(designTip)).ToString(), first(1))
         Using workbook As New XLWorkbook(book)
             Assert.Equal({"PileCPTResults", "Bent_1", "Bent_2"}, workbook.Worksheets.Select(Function(s) s.Name).ToArray())
