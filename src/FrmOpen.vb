@@ -294,10 +294,11 @@ OpenFile_Click_Error:
 
 
         ' Elevation(i) = datum − depth. For example, datum 12.5 and depth 40 give −27.5.
+        ' SI and mV depths are still in metres here, so they are taken in feet for the check.
         ReDim Declarations.Elevation(0 To NumOfLines)
 
         For i = 0 To NumOfLines
-            Declarations.Elevation(i) = Declarations.ProjElevation - Declarations.Depth(i)
+            Declarations.Elevation(i) = Declarations.ProjElevation - Declarations.Depth(i) / If(Units = 1, 1, 0.3048)
         Next i
 
         'compare lowest elevation value to elevations input by user
