@@ -232,8 +232,9 @@ Partial Public Class FrmDesignPile
         Else
             Diam = (SizeChoice / 12.0) * 0.3048
         End If
-        ' Recalculation only runs once results are already charted.
-        If Chart2.Visible = True Then
+        ' Recalculation only runs once results are already charted, and not for a size of 0
+        ' (User Defined before a size is typed), which has no capacity to plot.
+        If Chart2.Visible = True And SizeChoice > 0 Then
             CalculateMethods()
         End If
     End Sub
@@ -246,7 +247,7 @@ Partial Public Class FrmDesignPile
     NumericUpDown1.ValueChanged, NumericUpDown1.Enter, NumericUpDown1.Leave
         SizeChoice = NumericUpDown1.Value
         If Units = 1 Then Diam = SizeChoice / 12.0 Else Diam = SizeChoice / 12.0 * 0.3048
-        If Chart2.Visible = True Then
+        If Chart2.Visible = True And SizeChoice > 0 Then
             CalculateMethods()
         End If
     End Sub

@@ -137,7 +137,7 @@ Public Class Modified_Schmertmann
         ' TempQ has NumDepths + 1 slots, so a window may hold at most NumDepths readings.
         Dim TempQ(NumDepths) As Single, TempSwap As Single
         Dim AvgQT As Single
-        Dim QT(NumDepths) As Single
+        Dim QT(NumOfPoints) As Single
 
 
         BotElev = D(N)
