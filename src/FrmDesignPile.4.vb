@@ -2348,6 +2348,16 @@ Partial Public Class FrmDesignPile
 				Next
 		End Select
 
+		' Chart2's right-click menu keeps Zoom Out and lists the curves just plotted under Methods,
+		' checked while shown. ChartContext_ItemClicked hides or shows the one clicked.
+		Dim methods As New ToolStripMenuItem("Methods") With {.Name = "Methods"}
+		For y As Integer = 10 To Chart2.Series.Count - 1
+			If Chart2.Series(y).Enabled Then methods.DropDownItems.Add(New ToolStripMenuItem(Chart2.Series(y).Name) With {.Checked = True, .CheckOnClick = True})
+		Next
+		AddHandler methods.DropDownItemClicked, AddressOf ChartContext_ItemClicked
+		Chart2.ContextMenuStrip.Items.RemoveByKey("Methods")
+		Chart2.ContextMenuStrip.Items.Add(methods)
+
 		' The toggle button appears only after the first plot.
 		btnToggle.Visible = True
 	End Sub

@@ -158,6 +158,26 @@ Public Class DesignTests
     End Sub
 
     <Fact>
+    Public Sub RightClickMenuHidesAndShowsAPlottedCurve()
+        Ui.Run(Sub()
+                   Dim design = Flow.Designed()
+                   Dim menu = design.Chart2.ContextMenuStrip
+                   Dim methods = CType(menu.Items("Methods"), ToolStripMenuItem)
+                   Dim listed = methods.DropDownItems.Cast(Of ToolStripMenuItem)()
+                   Assert.Equal({"LCPC_Ult_Design", "Schmert_Ult_Design"}, listed.Select(Function(i) i.Text).OrderBy(Function(n) n))
+                   Dim lcpc = listed.First(Function(i) i.Text = "LCPC_Ult_Design")
+                   lcpc.PerformClick()
+                   Assert.False(design.Chart2.Series("LCPC_Ult_Design").Enabled Or lcpc.Checked)
+                   lcpc.PerformClick()
+                   Assert.True(design.Chart2.Series("LCPC_Ult_Design").Enabled And lcpc.Checked)
+                   ' Zoom Out still resets a zoom and reaches no series.
+                   design.Chart2.ChartAreas(0).AxisY.ScaleView.Zoom(-20, -10)
+                   menu.Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = "Zoom Out").PerformClick()
+                   Assert.False(design.Chart2.ChartAreas(0).AxisY.ScaleView.IsZoomed)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SoilChartSwitchToggleAndScourPanel()
         Ui.Run(Sub()
                    Dim design = Flow.Designed()
