@@ -1,10 +1,12 @@
 ' Stand-in for System.Windows.Forms.DataVisualization.Charting, whose Mono build throws
 ' NotImplementedException. It keeps every value the program sets, holds the points it computes,
-' works out axis ranges from the data and draws each chart area as a box with its axis range and
-' titles and each enabled series as a line or markers. It is not a full chart renderer.
+' works out axis ranges from the data and draws each chart area as a box with its titles, labels
+' and grid lines at the axis intervals, each enabled series as a line or markers, the enabled
+' legends, and a series' tooltip for the point under the mouse. It is not a full chart renderer.
 Imports System.Collections.ObjectModel
 Imports System.ComponentModel
 Imports System.Drawing.Drawing2D
+Imports System.Text.RegularExpressions
 
 Namespace System.Windows.Forms.DataVisualization.Charting
 
@@ -146,7 +148,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             If Not IsUniqueName(item.Name) Then Throw New ArgumentException("A chart element named '" & item.Name & "' already exists.")
             MyBase.InsertItem(index, item)
             Attach(item)
-            Owner?.Invalidate()
+            Owner?.Changed()
         End Sub
 
         Protected Overrides Sub SetItem(index As Integer, item As T)
@@ -156,12 +158,12 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
         Protected Overrides Sub RemoveItem(index As Integer)
             MyBase.RemoveItem(index)
-            Owner?.Invalidate()
+            Owner?.Changed()
         End Sub
 
         Protected Overrides Sub ClearItems()
             MyBase.ClearItems()
-            Owner?.Invalidate()
+            Owner?.Changed()
         End Sub
 
         Private Sub Attach(item As T)
@@ -257,12 +259,12 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
         Protected Overrides Sub InsertItem(index As Integer, item As DataPoint)
             MyBase.InsertItem(index, item)
-            Owner?.Chart?.Invalidate()
+            Owner?.Chart?.Changed()
         End Sub
 
         Protected Overrides Sub ClearItems()
             MyBase.ClearItems()
-            Owner?.Chart?.Invalidate()
+            Owner?.Chart?.Changed()
         End Sub
 
         Friend Shared Function ToDouble(value As Object) As Double
@@ -287,7 +289,16 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public ReadOnly Property Points As DataPointCollection
         Public Property ChartArea As String = ""
         Public Property ChartType As SeriesChartType = SeriesChartType.Line
-        Public Property Enabled As Boolean = True
+        Private enabled_ As Boolean = True
+        Public Property Enabled As Boolean
+            Get
+                Return enabled_
+            End Get
+            Set(value As Boolean)
+                enabled_ = value
+                Chart?.Changed()
+            End Set
+        End Property
         Public Property Color As Color = Color.Empty
         Public Property BorderColor As Color = Color.Empty
         Public Property BorderDashStyle As ChartDashStyle = ChartDashStyle.Solid
@@ -429,13 +440,13 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Sub Zoom(viewStart As Double, viewEnd As Double)
             viewMin = Math.Min(viewStart, viewEnd)
             viewMax = Math.Max(viewStart, viewEnd)
-            axis.Area?.Chart?.Invalidate()
+            axis.Area?.Chart?.Changed()
         End Sub
 
         Public Sub ZoomReset(Optional numberOfViews As Integer = 0)
             viewMin = Double.NaN
             viewMax = Double.NaN
-            axis.Area?.Chart?.Invalidate()
+            axis.Area?.Chart?.Changed()
         End Sub
     End Class
 
@@ -478,7 +489,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             End Get
             Set(value As Double)
                 min = value
-                Area?.Chart?.Invalidate()
+                Area?.Chart?.Changed()
             End Set
         End Property
 
@@ -489,7 +500,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             End Get
             Set(value As Double)
                 max = value
-                Area?.Chart?.Invalidate()
+                Area?.Chart?.Changed()
             End Set
         End Property
 
@@ -501,8 +512,15 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             End Get
             Set(value As Double)
                 interval_ = value
-                Area?.Chart?.Invalidate()
+                Area?.Chart?.Changed()
             End Set
+        End Property
+
+        ''' <summary>The interval the labels and grid follow: the value set, or about five steps over the view.</summary>
+        Friend ReadOnly Property ViewInterval As Double
+            Get
+                Return If(interval_ > 0, interval_, NiceStep(ScaleView.ViewMaximum - ScaleView.ViewMinimum))
+            End Get
         End Property
 
         Private Shared Function NiceStep(range As Double) As Double
@@ -675,6 +693,11 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
         Private dataSource_ As Object
         Private bindPending As Boolean
+        Private painting As Boolean
+        Private ReadOnly hoverTip As New ToolTip
+        Private hoverText As String = ""
+        ''' <summary>Where each point of a series with a tooltip was last drawn.</summary>
+        Private ReadOnly drawn As New List(Of Tuple(Of PointF, Series, DataPoint))
 
         Public Sub New()
             ChartAreas = New ChartAreaCollection(Me)
@@ -701,7 +724,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Set(value As Object)
                 dataSource_ = value
                 bindPending = value IsNot Nothing
-                Invalidate()
+                Changed()
             End Set
         End Property
 
@@ -728,6 +751,11 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             If bindPending Then DataBind()
         End Sub
 
+        ''' <summary>Asks for a repaint, but not for what Customize sets while the chart is drawn.</summary>
+        Friend Sub Changed()
+            If Not painting Then Invalidate()
+        End Sub
+
         Friend Function SeriesOf(area As ChartArea) As IEnumerable(Of Series)
             Dim firstName As String = If(ChartAreas.Count > 0, ChartAreas(0).Name, "")
             Return Series.Where(Function(s) s.Enabled AndAlso If(s.ChartArea = "", firstName, s.ChartArea) = area.Name)
@@ -741,16 +769,43 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             MyBase.OnPaint(e)
-            BindIfPending()
-            RaiseEvent Customize(Me, EventArgs.Empty)
+            painting = True
+            Try
+                BindIfPending()
+                RaiseEvent Customize(Me, EventArgs.Empty)
+            Finally
+                painting = False
+            End Try
             Dim g As Graphics = e.Graphics
             g.Clear(BackColor)
+            drawn.Clear()
             Dim areas = ChartAreas.Where(Function(a) a.Visible).ToList()
             For i As Integer = 0 To areas.Count - 1
                 Dim slot As New RectangleF(0, CSng(i * Height / areas.Count), Width, CSng(Height / areas.Count))
                 DrawArea(g, areas(i), slot)
             Next
+            For Each legend In Legends.Where(Function(l) l.Enabled)
+                DrawLegend(g, legend)
+            Next
             RaiseEvent PostPaint(Me, New ChartPaintEventArgs(Me, g))
+        End Sub
+
+        ''' <summary>Shows the tooltip of the series point under the mouse, its #VALX and #VALY filled in.</summary>
+        Protected Overrides Sub OnMouseMove(e As MouseEventArgs)
+            MyBase.OnMouseMove(e)
+            Dim near = drawn.Where(Function(d) Math.Abs(d.Item1.X - e.X) <= 5 AndAlso Math.Abs(d.Item1.Y - e.Y) <= 5).
+                OrderBy(Function(d) Math.Abs(d.Item1.X - e.X) + Math.Abs(d.Item1.Y - e.Y)).FirstOrDefault()
+            Dim text As String = If(near Is Nothing, "", Regex.Replace(near.Item2.ToolTip, "#VAL([XY])(?:\{([^}]*)\})?",
+                Function(m) If(m.Groups(1).Value = "X", near.Item3.XValue, near.Item3.YValues(0)).ToString(m.Groups(2).Value)))
+            If text = hoverText Then Exit Sub
+            hoverText = text
+            If text = "" Then hoverTip.Hide(Me) Else hoverTip.Show(text, Me, e.X + 12, e.Y + 12)
+        End Sub
+
+        Protected Overrides Sub OnMouseLeave(e As EventArgs)
+            MyBase.OnMouseLeave(e)
+            hoverText = ""
+            hoverTip.Hide(Me)
         End Sub
 
         Private Sub DrawArea(g As Graphics, area As ChartArea, slot As RectangleF)
@@ -759,6 +814,15 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Using back As New SolidBrush(area.BackColor)
                 g.FillRectangle(back, box)
             End Using
+            For Each axis In {area.AxisX, area.AxisY}
+                If Not axis.MajorGrid.Enabled Then Continue For
+                Using pen As New Pen(axis.MajorGrid.LineColor, axis.MajorGrid.LineWidth)
+                    For Each value In Steps(axis, If(axis.MajorGrid.Interval > 0, axis.MajorGrid.Interval, axis.ViewInterval))
+                        Dim pixel = CSng(axis.ValueToPixelPosition(value))
+                        If axis.IsVertical Then g.DrawLine(pen, box.Left, pixel, box.Right, pixel) Else g.DrawLine(pen, pixel, box.Top, pixel, box.Bottom)
+                    Next
+                End Using
+            Next
             g.DrawRectangle(Pens.Black, box.X, box.Y, box.Width, box.Height)
             DrawAxisText(g, area.AxisX, box)
             DrawAxisText(g, area.AxisY, box)
@@ -772,23 +836,79 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             g.Restore(state)
         End Sub
 
+        ''' <summary>The values at every step from the axis minimum that lie in the view.</summary>
+        Private Shared Function Steps(axis As Axis, stepSize As Double) As IEnumerable(Of Double)
+            Dim low As Double = axis.ScaleView.ViewMinimum, high As Double = axis.ScaleView.ViewMaximum
+            If Not stepSize > 0 OrElse Not (high - low) / stepSize <= 500 Then Return {}
+            Dim first As Double = Math.Ceiling((low - axis.Minimum) / stepSize - 0.000001)
+            Dim last As Double = Math.Floor((high - axis.Minimum) / stepSize + 0.000001)
+            Return Enumerable.Range(0, CInt(Math.Max(0, last - first + 1))).Select(Function(k) Math.Round(axis.Minimum + (first + k) * stepSize, 9))
+        End Function
+
+        ''' <summary>A label at each label interval (one that would overlap the last is left out), and the title.</summary>
         Private Sub DrawAxisText(g As Graphics, axis As Axis, box As RectangleF)
             Dim font As Font = axis.TitleFont
             Dim format As String = If(axis.LabelStyle.Format = "", "0.##", axis.LabelStyle.Format)
-            Dim low As String = axis.ScaleView.ViewMinimum.ToString(format)
-            Dim high As String = axis.ScaleView.ViewMaximum.ToString(format)
-            If axis.IsVertical Then
-                Dim top As String = If(axis.IsReversed, low, high), bottom As String = If(axis.IsReversed, high, low)
-                g.DrawString(top, font, Brushes.Black, box.Left - 50, box.Top - 6)
-                g.DrawString(bottom, font, Brushes.Black, box.Left - 50, box.Bottom - 6)
-                g.DrawString(axis.Title, font, Brushes.Black, box.Left - 50, box.Top + box.Height / 2)
-            Else
-                Dim left As String = If(axis.IsReversed, high, low), right As String = If(axis.IsReversed, low, high)
-                g.DrawString(left, font, Brushes.Black, box.Left, box.Top - 16)
-                Dim size As SizeF = g.MeasureString(right, font)
-                g.DrawString(right, font, Brushes.Black, box.Right - size.Width, box.Top - 16)
-                g.DrawString(axis.Title, font, Brushes.Black, box.Left, box.Bottom + 6)
+            Dim lastEdge As Single = Single.NaN
+            Using brush As New SolidBrush(axis.LabelStyle.ForeColor), titleBrush As New SolidBrush(axis.TitleForeColor)
+                For Each value In Steps(axis, If(axis.LabelStyle.Interval > 0, axis.LabelStyle.Interval, axis.ViewInterval))
+                    Dim label As String = value.ToString(format)
+                    Dim size As SizeF = g.MeasureString(label, font)
+                    Dim pixel = CSng(axis.ValueToPixelPosition(value))
+                    If Not Single.IsNaN(lastEdge) AndAlso Math.Abs(pixel - lastEdge) < If(axis.IsVertical, size.Height, size.Width + 4) Then Continue For
+                    lastEdge = pixel
+                    If axis.IsVertical Then
+                        g.DrawString(label, font, brush, box.Left - 3 - size.Width, pixel - size.Height / 2)
+                    Else
+                        g.DrawString(label, font, brush, pixel - size.Width / 2, box.Bottom + 2)
+                    End If
+                Next
+                If axis.IsVertical Then
+                    Dim state = g.Save()
+                    g.TranslateTransform(box.Left - 52, box.Top + box.Height / 2)
+                    g.RotateTransform(-90)
+                    g.DrawString(axis.Title, font, titleBrush, -g.MeasureString(axis.Title, font).Width / 2, 0)
+                    g.Restore(state)
+                Else
+                    g.DrawString(axis.Title, font, titleBrush, box.Left, box.Bottom + 18)
+                End If
+            End Using
+        End Sub
+
+        ''' <summary>One entry for each enabled series shown in the legend: its line, marker and text.</summary>
+        Private Sub DrawLegend(g As Graphics, legend As Legend)
+            Dim p As ElementPosition = legend.Position
+            Dim box As RectangleF = If(p.Auto, New RectangleF(0, Height * 0.85F, Width, Height * 0.15F),
+                New RectangleF(p.X * Width / 100, p.Y * Height / 100, p.Width * Width / 100, p.Height * Height / 100))
+            If Not legend.BackColor.IsEmpty Then
+                Using back As New SolidBrush(legend.BackColor)
+                    g.FillRectangle(back, box)
+                End Using
             End If
+            Dim font As Font = If(legend.Font, Me.Font)
+            Dim entries = Series.Where(Function(s) s.Enabled AndAlso s.IsVisibleInLegend).ToList()
+            If legend.LegendItemOrder = LegendItemOrder.ReversedSeriesOrder Then entries.Reverse()
+            Dim names = entries.Select(Function(s) If(s.LegendText = "", s.Name, s.LegendText)).ToList()
+            Dim rowHeight As Single = font.GetHeight(g) + 2
+            Dim rows As Integer = Math.Max(1, CInt(Math.Floor(box.Height / rowHeight)))
+            Dim columnWidth As Single = names.Select(Function(n) g.MeasureString(n, font).Width).DefaultIfEmpty(0).Max() + 30 + legend.ItemColumnSpacing
+            For i As Integer = 0 To entries.Count - 1
+                Dim x As Single = box.X + (i \ rows) * columnWidth, y As Single = box.Y + (i Mod rows) * rowHeight + rowHeight / 2
+                Dim colour As Color = If(entries(i).Color.IsEmpty, Color.SteelBlue, entries(i).Color)
+                Using pen As New Pen(colour, Math.Max(1, entries(i).BorderWidth))
+                    g.DrawLine(pen, x + 2, y, x + 24, y)
+                End Using
+                If entries(i).MarkerStyle <> MarkerStyle.None Then DrawMarker(g, entries(i), colour, New PointF(x + 13, y))
+                g.DrawString(names(i), font, Brushes.Black, x + 28, y - rowHeight / 2)
+            Next
+        End Sub
+
+        Private Shared Sub DrawMarker(g As Graphics, s As Series, colour As Color, c As PointF)
+            Dim size As Single = Math.Max(2, s.MarkerSize)
+            Dim mark As New RectangleF(c.X - size / 2, c.Y - size / 2, size, size)
+            Using fill As New SolidBrush(If(s.MarkerColor.IsEmpty, colour, s.MarkerColor))
+                If s.MarkerStyle = MarkerStyle.Circle Then g.FillEllipse(fill, mark) Else g.FillRectangle(fill, mark)
+            End Using
         End Sub
 
         Private Sub DrawSeries(g As Graphics, area As ChartArea, s As Series, stackBase As Dictionary(Of Integer, Double))
@@ -812,19 +932,16 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                         Using barPen As New Pen(If(points(i).Color.IsEmpty, colour, points(i).Color), pen.Width)
                             g.DrawLine(barPen, toPixel(points(i).XValue, start), toPixel(points(i).XValue, finish))
                         End Using
+                        If s.ToolTip <> "" Then drawn.Add(Tuple.Create(toPixel(points(i).XValue, finish), s, points(i)))
                     Next
-                ElseIf s.ChartType <> SeriesChartType.Point AndAlso points.Count > 1 Then
-                    g.DrawLines(pen, points.Select(Function(p) toPixel(p.XValue, p.YValues(0))).ToArray())
+                Else
+                    If s.ChartType <> SeriesChartType.Point AndAlso points.Count > 1 Then g.DrawLines(pen, points.Select(Function(p) toPixel(p.XValue, p.YValues(0))).ToArray())
+                    If s.ToolTip <> "" Then drawn.AddRange(points.Select(Function(p) Tuple.Create(toPixel(p.XValue, p.YValues(0)), s, p)).Where(Function(d) area.PlotBox.Contains(d.Item1)))
                 End If
                 If s.MarkerStyle <> MarkerStyle.None OrElse s.ChartType = SeriesChartType.Point Then
-                    Dim size As Single = Math.Max(2, s.MarkerSize)
-                    Using fill As New SolidBrush(If(s.MarkerColor.IsEmpty, colour, s.MarkerColor))
-                        For i As Integer = 0 To points.Count - 1 Step Math.Max(1, s.MarkerStep)
-                            Dim c As PointF = toPixel(points(i).XValue, points(i).YValues(0))
-                            Dim mark As New RectangleF(c.X - size / 2, c.Y - size / 2, size, size)
-                            If s.MarkerStyle = MarkerStyle.Circle Then g.FillEllipse(fill, mark) Else g.FillRectangle(fill, mark)
-                        Next
-                    End Using
+                    For i As Integer = 0 To points.Count - 1 Step Math.Max(1, s.MarkerStep)
+                        DrawMarker(g, s, colour, toPixel(points(i).XValue, points(i).YValues(0)))
+                    Next
                 End If
             End Using
         End Sub
