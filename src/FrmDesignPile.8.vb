@@ -245,6 +245,13 @@ Partial Public Class FrmDesignPile
     ''' </summary>
     Public Sub NumericUpDown1_Leave(sender As Object, e As EventArgs) Handles _
     NumericUpDown1.ValueChanged, NumericUpDown1.Enter, NumericUpDown1.Leave
+        ' Mono moves a typed number into Value only on Return. A shown number that differs from the
+        ' size already taken is put into Value here, as .NET does on leaving the box, and its
+        ' ValueChanged takes it.
+        If NumericUpDown1.Value = SizeChoice And Val(NumericUpDown1.Text) <> SizeChoice Then
+            NumericUpDown1.Value = Math.Max(NumericUpDown1.Minimum, Math.Min(NumericUpDown1.Maximum, CDec(Val(NumericUpDown1.Text))))
+            Exit Sub
+        End If
         SizeChoice = NumericUpDown1.Value
         If Units = 1 Then Diam = SizeChoice / 12.0 Else Diam = SizeChoice / 12.0 * 0.3048
         If Chart2.Visible = True And SizeChoice > 0 Then

@@ -33,7 +33,7 @@ Partial Public Class FrmDesignPile
             Me.cmbPileShape.Focus()
             Exit Sub
         End If
-        If IsNumeric(SizeChoice) = False Then
+        If SizeChoice = 0 Then
             MsgBox(" Selection of Pile Size is required before capacity methods can be calculated.", MsgBoxStyle.Critical)
             Me.cmbPileShape.Focus()
             Exit Sub

@@ -99,13 +99,27 @@ Public Class DesignTests
                    ' The user picks User Defined, clicks into the size box, types 8 and leaves it.
                    design.cmbPileSize.SelectedItem = "User Defined"
                    design.NumericUpDown1.Focus()
-                   design.NumericUpDown1.Value = 8
-                   design.cmbxDesign.Focus()
+                   design.NumericUpDown1.Text = "8"
+                   design.TxtElevation.Focus()
                    Assert.False(design.IsDisposed)
                    Assert.Equal(Math.Sqrt(4 * (8 / 12.0) ^ 2 * 7 / 22), Declarations.EqDiam, 5)
                    Dim curve As DataPoint = design.Chart2.Series("Schmert_Ult_Design").Points(100)
                    Assert.Equal(LongTermScour.Schmert_Ult_lt(100), curve.XValue, 3)
                    Assert.True(curve.XValue > 0)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LeavingAFieldBeforeAUserDefinedSizeIsGivenAsksForIt()
+        Ui.Run(Sub()
+                   Dim design = Flow.Designed()
+                   ' The user picks User Defined, clicks into the size box, then passes through Datum Elevation.
+                   design.cmbPileSize.SelectedItem = "User Defined"
+                   design.NumericUpDown1.Focus()
+                   design.TxtElevation.Focus()
+                   design.TxtWaterTable.Focus()
+                   Assert.False(design.IsDisposed)
+                   Assert.Contains(" Selection of Pile Size is required before capacity methods can be calculated.", Ui.Messages)
                End Sub)
     End Sub
 
