@@ -149,10 +149,13 @@ Class ERTC3
     Shared Sub Sleeve_ERTC3(ByVal N As Object)
 
         If AutoLayers = True Then
-            ' At the last increment qc is not averaged with a next reading, and the soil fractions
-            ' keep the values left by the previous call.
+            ' At the last increment qc is not averaged with a next reading; the soil fractions
+            ' come from the increment itself.
             If N + 1 > NumOfIncr Then
                 Qavg = (QTip(N) + QTip(N)) / 2
+                SandValue = gp_sm(N) / 100
+                ClayValue = cl_ch(N) / 100
+                SiltValue = sc_ml(N) / 100
             Else
                 Qavg = (QTip(N) + QTip(N + 1)) / 2
                 SandValue = gp_sm(N) / 100
