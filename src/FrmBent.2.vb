@@ -135,11 +135,13 @@ Partial Public Class FrmBent
   ''' </summary>
   Private Sub gvBent_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gvBent.CellEndEdit
     If gvBent.CurrentRow.Cells(11).Selected Then
-      ' This is the same load rule as in RowValidating. Every valid load edit appends a blank row,
-      ' including a second edit of the same row.
+      ' This is the same load rule as in RowValidating. A valid load edit on the last row appends a
+      ' blank row.
       If (Decimal.TryParse(gvBent.CurrentRow.Cells(11).Value, cellNumber) AndAlso Not IsNothing(gvBent.CurrentRow.Cells(11).Value)) AndAlso (cellNumber >= 1) AndAlso (cellNumber <= 999) Then
-        Dim NewRowValues() As String = {""}
-        gvBent.Rows.Add(NewRowValues)
+        If gvBent.CurrentRow.Index = gvBent.Rows.Count - 1 Then
+          Dim NewRowValues() As String = {""}
+          gvBent.Rows.Add(NewRowValues)
+        End If
       Else
         MsgBox(" Load is required and must be an integer greater than zero. ", MsgBoxStyle.Critical, " Data Entry Message")
         cmdBent.Enabled = True
