@@ -104,8 +104,7 @@ Partial Public Class FrmBent
       gvBent.CurrentRow.Cells(10).Selected = True
       Exit Sub
     End If
-    ' Load must round to 1 through 999. "0.6" rounds to 1 and passes, while "0.4" rounds to 0 and
-    ' fails.
+    ' Load must lie from 1 through 999, so "0.6" fails.
     If (Decimal.TryParse(gvBent.CurrentRow.Cells(11).Value, cellNumber) AndAlso Not IsNothing(gvBent.CurrentRow.Cells(11).Value)) AndAlso (cellNumber >= 1) AndAlso (cellNumber <= 999) Then
 
     Else
@@ -116,7 +115,7 @@ Partial Public Class FrmBent
       Exit Sub
     End If
 
-    ' Resistance factor must round to 0 or 1. "0.75" is held as 1 and passes.
+    ' Resistance factor must lie from 0 through 1, so "0.75" passes and "1.4" fails.
     If (Decimal.TryParse(gvBent.CurrentRow.Cells(12).Value, cellNumber) AndAlso cellNumber >= 0 AndAlso cellNumber <= 1) Then
     Else
       MsgBox(" Resistance Factor is required and must be greater than zero and less than or equal to 1. ", MsgBoxStyle.Critical, " Data Entry Message")

@@ -103,7 +103,7 @@ Partial Public Class FrmBent
 
         For Each r As DataGridViewRow In gvBent.Rows   'validation code for each dataGridView input
             ' A bent number is required because it names this bent's result columns.
-            If IsNothing(r.Cells(0).Value) Then
+            If IsNothing(r.Cells(0).Value) Or r.Cells(0).Value = "" Then
                 MsgBox(" Bent Number is required.  If this is a row that is not needed, please delete it by selecting the entire row and pressing the delete key.", vbCritical, " Data Entry Message")
                 cmdBent.Enabled = True
                 r.Cells(0).Selected = True

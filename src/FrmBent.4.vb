@@ -140,12 +140,11 @@ Partial Public Class FrmBent
                 For i As Integer = 0 To db_dt.Rows.Count - 1
                     For c As Integer = 0 To db_dt.Columns.Count() - 1
                         ' Only the first pass is at oldrow1, so row 2 gets the column names and
-                        ' later passes write row values below it.
+                        ' every pass writes its row values one row below.
                         If rowNO1 = oldrow1 Then
                             Ex_sht.Cells(rowNO1, colNO1) = db_dt.Columns(c).ToString
-                        Else
-                            Ex_sht.Cells(rowNO1, colNO1) = db_dt.Rows(i).ItemArray(c).ToString
                         End If
+                        Ex_sht.Cells(rowNO1 + 1, colNO1) = db_dt.Rows(i).ItemArray(c).ToString
                         colNO1 = colNO1 + 1
                     Next
                     colNO1 = 1
@@ -179,6 +178,7 @@ Partial Public Class FrmBent
         Finally
             ' Runs on success, error and cancel alike, so the Excel process is always closed and
             ' an unsaved workbook is discarded.
+            xcelapp.DisplayAlerts = False
             xcelapp.Quit()
             wb = Nothing
             xcelapp = Nothing
@@ -198,8 +198,8 @@ Partial Public Class FrmBent
             ' checked here.
             If TxtElevation.Text = "-" Then
             Else
-                ' cellNumber is an Integer, so the parsed value is converted to a whole number
-                ' before the 999.99 comparison. There is no lower bound.
+                ' cellNumber is a Decimal, so the parsed value is compared with 999.99 as typed.
+                ' There is no lower bound.
                 If Decimal.TryParse(TxtElevation.Text, cellNumber) AndAlso cellNumber <= 999.99 Then
 
                     ' Decimal places are counted by splitting on ".", so "12.345" fails and

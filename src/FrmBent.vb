@@ -40,7 +40,7 @@ Partial Public Class FrmBent
     Public datBent As New DataTable
     Public dsNew = New DataSet()
     Public dtAllBents As DataTable = New DataTable()
-    Private cellNumber As Integer
+    Private cellNumber As Decimal
 
     Public Sub New()
         InitializeComponent()
