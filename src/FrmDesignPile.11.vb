@@ -238,8 +238,8 @@ Partial Public Class FrmDesignPile
         End If
        
         ' Replotting rebuilds Chart2, so the design-method filter is applied again while the
-        ' design panel is open.
-        If PanelDesign.Visible Then
+        ' design panel is open and a design method has been chosen.
+        If PanelDesign.Visible AndAlso cmbxDesign.SelectedItem IsNot Nothing Then
             Method_Change_PanelDesign()
         End If
     End Sub
