@@ -237,13 +237,9 @@ Partial Public Class FrmDesignPile
 			' so 12.6 gives 13.01.
 			Chart2.ChartAreas(0).AxisY.Minimum = Math.Round(Elev.Min, 0) - 1
 			Chart2.ChartAreas(0).AxisY.Maximum = Math.Round(Elev.Max, 0) + 0.01
-			If Elev.Min > 0 Then
-				Chart2.ChartAreas(0).AxisY.Minimum = Math.Ceiling(Elev.Min / 10) * 10
-			Else
-				' At or below zero, the minimum is floored to a multiple of 10, so -43.2 gives -50
-				' and the lowest point lies inside the axis.
-				Chart2.ChartAreas(0).AxisY.Minimum = Math.Floor(Elev.Min / 10) * 10
-			End If
+			' The minimum is floored to a multiple of 10, so -43.2 gives -50 and 12.6 gives 10, and
+			' the lowest point lies inside the axis.
+			Chart2.ChartAreas(0).AxisY.Minimum = Math.Floor(Elev.Min / 10) * 10
 			Chart2.ChartAreas(0).AxisY.Interval = 10
 			Chart2.ChartAreas(0).AxisY.Title = " Elevation (ft.)"
 			Chart2.ChartAreas(0).AxisY.LabelStyle.Format = "#.#"
