@@ -136,7 +136,7 @@ Partial Public Class FrmDesignPile
             Dim currCol As Integer = 11
             Dim startRow As Integer = currRow
 
-            For j As Integer = 0 To dat.Rows.Count - 1
+            For j As Integer = -1 To dat.Rows.Count - 1
                 'write the column names in the first row
                 'loop through each column in the current table
                 For i As Integer = 0 To dat.Columns.Count - 1

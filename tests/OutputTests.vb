@@ -45,7 +45,9 @@ Public Class OutputTests
             Assert.Equal("0", sheet.Cell("I6").GetString())
             Assert.Equal("Depth", sheet.Cell("K3").GetString())
             Dim lcpc = Enumerable.Range(11, 90).First(Function(c) sheet.Cell(3, c).GetString() = "LCPC_Ult_Design")
-            Assert.Equal(CDbl(LongTermScour.LCPC_Ult_lt(51)), CDbl(sheet.Cell(54, lcpc).GetString()), 2)
+            ' The table's first row, at depth 0, stands under its headers.
+            Assert.Equal("0", sheet.Cell("K4").GetString())
+            Assert.Equal(CDbl(LongTermScour.LCPC_Ult_lt(51)), CDbl(sheet.Cell(55, lcpc).GetString()), 2)
         End Using
     End Sub
 
