@@ -106,9 +106,9 @@ Partial Public Class FrmDesignPile
             If TxtResistance.Text.Length = 1 Then
                 If TxtResistance.Text = "." Then
                     Exit Sub
-                ElseIf CSng(TxtResistance.Text) = 0.0 Then
+                ElseIf TxtResistance.Text = "0" Then
                     Exit Sub
-                ElseIf CSng(TxtResistance.Text) = 1.0 Then
+                ElseIf TxtResistance.Text = "1" Then
                     Exit Sub
                 Else
                     MsgBox(" Resistance Factor first character must be a zero, decimal point or 1. ", MsgBoxStyle.Critical, " Data Entry Message")
@@ -119,15 +119,15 @@ Partial Public Class FrmDesignPile
             If TxtResistance.Text.Length > 1 Then
                 Dim a As Array
                 a = TxtResistance.Text.Split(".")
-                ' Range checking waits until at least one digit follows the point. "0." can still
-                ' be typed, "0.85" passes, and "1.5" is cleared.
+                ' With a point, range checking waits until at least one digit follows it. "0." can
+                ' still be typed, "0.85" passes, and "1.5" is cleared.
                 If a.Length > 1 Then
                     If a(1).Length > 2 Then
                         MsgBox(" Resistance Factor can only have 2 decimal places (format 000.00). ", MsgBoxStyle.Critical, " Data Entry Message")
                         TxtResistance.Clear()
                         Exit Sub
                     ElseIf a(1).Length >= 1 Then
-                        If CSng(TxtResistance.Text) > 0.0 And CSng(TxtResistance.Text) <= 1.0 Then
+                        If IsNumeric(TxtResistance.Text) AndAlso (CSng(TxtResistance.Text) > 0.0 And CSng(TxtResistance.Text) <= 1.0) Then
                             Exit Sub
                         Else
                             MsgBox(" Resistance Factor must be greater than zero and less than or equal to 1. ", MsgBoxStyle.Critical, " Data Entry Message")
@@ -135,6 +135,10 @@ Partial Public Class FrmDesignPile
                             Exit Sub
                         End If
                     End If
+                ElseIf IsNumeric(TxtResistance.Text) AndAlso CSng(TxtResistance.Text) > 1.0 Then
+                    MsgBox(" Resistance Factor must be greater than zero and less than or equal to 1. ", MsgBoxStyle.Critical, " Data Entry Message")
+                    TxtResistance.Clear()
+                    Exit Sub
                 End If
             End If
         End If
@@ -168,7 +172,7 @@ Partial Public Class FrmDesignPile
             End If
             ' Pile load is the factored load divided by the resistance factor, e.g. 150 / 0.75 =
             ' 200. It is only computed once a resistance factor has been entered.
-            If TxtResistance.Text.Length > 0 Then
+            If IsNumeric(TxtResistance.Text) AndAlso CSng(TxtResistance.Text) <> 0 Then
                 TxtPileLoad.Text = CSng(TxtFactoredLoad.Text) / CSng(TxtResistance.Text)
             End If
         Else
@@ -451,7 +455,6 @@ Partial Public Class FrmDesignPile
         Chart5.ChartAreas(0).AxisY.Maximum = 9
         Chart5.ChartAreas(0).AxisY.LabelStyle.Format = "#.#"
         Chart5.ChartAreas(0).AxisY.Title = "Soil Types - Robertson 2010"
-        Chart5.Series("Soil").ToolTip = "Type = #VALY{N2}" + vbCrLf + "Elev = #VALX{N2}"
     End Sub
 
     ''' <summary>

@@ -27,14 +27,13 @@ Partial Public Class FrmDesignPile
             Exit Sub
         End If
 
-        ' Only presence is tested here. Whether the text is numeric is left to the conversions
-        ' below.
-        If TxtResistance.Text.Length > 0 And TxtFactoredLoad.Text.Length > 0 Then
+        ' A resistance factor still being typed, such as "." or "0.", is not yet a number other
+        ' than zero, so it gets the message below.
+        If IsNumeric(TxtResistance.Text) AndAlso CSng(TxtResistance.Text) <> 0 AndAlso TxtFactoredLoad.Text.Length > 0 Then
 
             ' Required nominal resistance = factored load / resistance factor, e.g. 300 / 0.75 =
-            ' 400. Both operands are Decimal, so a resistance factor of 0 throws
-            ' DivideByZeroException. Text that is not a number throws on conversion. The quotient
-            ' is kept as text, and the table search below compares against that text.
+            ' 400. The quotient is kept as text, and the table search below compares against that
+            ' text.
             TxtPileLoad.Text = CDec(TxtFactoredLoad.Text) / CDec(TxtResistance.Text)
         Else
             MsgBox("Please enter numeric values for both Factored Load and Resistance Factor. ", MsgBoxStyle.Critical, " Data Entry Message")
