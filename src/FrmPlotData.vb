@@ -281,7 +281,6 @@ Public Class FrmPlotData
         Chart5.ChartAreas(0).AxisY.Maximum = 9
         Chart5.ChartAreas(0).AxisY.LabelStyle.Format = "#.#"
         Chart5.ChartAreas(0).AxisY.Title = "Soil Types - Robertson 2010"
-        Chart5.Series("Soil").ToolTip = "Type = #VALY{N2}" & vbCrLf & "Elev = #VALX{N2}"
 
         'sets the color of probability points in Chart 5
         For Each DP As DataVisualization.Charting.DataPoint In Chart5.Series(0).Points
@@ -480,11 +479,11 @@ Public Class FrmPlotData
             Dim foundRows() As DataRow ' this will hold rows matching from the datatable
             ' For example, minval 10 and maxval 20 in depth mode give "depth >=10AND depth <=20".
             foundRows = table.Select(strAxis & " >=" & minval & "AND " & strAxis & " <=" & maxval) 'Search the datatable
-            ' When no reading falls inside the window, table2 stays the new empty table declared
-            ' above.
+            ' When no reading falls inside the window, table2 takes a copy of every reading.
             If (foundRows.Length <> 0) Then
                 table2 = foundRows.CopyToDataTable() 'if found, copy the rows to new table, ensure it is not empty
             Else
+                table2 = table.Copy()
             End If
             'sleeve
             xminval = table2.Compute("Min(sleeve)", "").ToString()
@@ -511,6 +510,7 @@ Public Class FrmPlotData
             If foundRows.Length <> 0 Then
                 table2 = foundRows.CopyToDataTable() 'if found, copy the rows to new table, ensure it is not empty
             Else
+                table2 = table.Copy()
             End If
             'tip
             xminval = table2.Compute("Min(tip)", "").ToString()
@@ -535,6 +535,7 @@ Public Class FrmPlotData
             If foundRows.Length <> 0 Then
                 table2 = foundRows.CopyToDataTable() 'if found, copy the rows to new table
             Else
+                table2 = table.Copy()
             End If
             'Chart1
             xminval = table2.Compute("Min(tip)", "").ToString()
