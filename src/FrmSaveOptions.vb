@@ -5,10 +5,12 @@ Public Class FrmSaveOptions
     ''' </summary>
     Public OutputFormat As Integer
     Dim isInitialised As Boolean = False
+    Dim formatOnOpen As Integer
 
     Public Sub FrmSaveOptions_Load(eventSender As System.Object, eventArgs As System.EventArgs) Handles MyBase.Load
         ' BtnSpace starts checked, so its CheckedChanged fires during InitializeComponent, before
         ' Load; this flag ignores that.
+        formatOnOpen = OutputFormat
         isInitialised = True
     End Sub
 
@@ -25,6 +27,7 @@ Public Class FrmSaveOptions
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles BtnCancel.Click
+        OutputFormat = formatOnOpen
         Me.Close()
     End Sub
 
