@@ -53,8 +53,13 @@ L0:
             MsgBox(" Enter value for the tip resistance for option 3 ", vbCritical)
             Exit Sub
         End If
-        ' The typed value is checked against the highest reading in the whole record.
-        If CDbl(TxtTipEntry.Text) > QTip.Max Then
+        If Not IsNumeric(TxtTipEntry.Text) Then
+            MsgBox(" Enter a numeric value for the tip resistance for option 3 ", vbCritical)
+            TxtTipEntry.Focus()
+            Exit Sub
+        End If
+        ' The typed value is checked against the maximum tip-zone reading shown on the form.
+        If CDbl(TxtTipEntry.Text) > Qmax Then
             MsgBox(" The entered value is higher than maximum cone tip reading", vbCritical)
             TxtTipEntry.Text = ""
             TxtTipEntry.Focus()
