@@ -93,11 +93,11 @@ Public Class LCPC
             sandsilt = 0
             ' zsum starts at 1, so zsum - 1 is the number of increments inside the layer.
             zsum = 1
-            ' Stops one short of NumOfIncr because each step also reads QTip(j + 1).
-            For j = 1 To NumOfIncr - 1
+            ' The QTip term stops one short of NumOfIncr because it also reads QTip(j + 1).
+            For j = 1 To NumOfIncr
                 If D(j) > TopElev(i) And D(j) <= BotElev(i) Then
                     ' Example: Incr 0.1 with QTip 10 and 12 adds 1.1.
-                    qt_sum = qt_sum + (QTip(j) + QTip(j + 1)) * Incr / 2
+                    If j < NumOfIncr Then qt_sum = qt_sum + (QTip(j) + QTip(j + 1)) * Incr / 2
                     sand = sand + gp_sm(j) / 100
                     clay = clay + (sc_ml(j) + cl_ch(j)) / 100
                     sandsilt = sandsilt + (gp_sm(j) + sc_ml(j)) / 100
@@ -194,10 +194,13 @@ Public Class LCPC
     End Sub
     Public Shared Sub Sleeve_LCPC(ByVal N As Integer)
         If AutoLayers = True Then
-            ' At the last increment only the resistance is set. The soil fractions are not
-            ' reassigned and keep the values from the previous call.
+            ' At the last increment qc is not averaged with a next reading; the soil fractions
+            ' come from the increment itself.
             If (N + 1) > NumOfIncr Then
                 Qavg = (QTip(N) + QTip(N)) / 2
+                SandValue = gp_sm(N) / 100
+                ClayValue = (sc_ml(N) + cl_ch(N)) / 100
+                SSValue = (gp_sm(N) + sc_ml(N)) / 100
             Else
                 Qavg = (QTip(N) + QTip(N + 1)) / 2
                 SandValue = gp_sm(N) / 100
