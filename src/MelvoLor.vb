@@ -325,7 +325,7 @@ Class Almeida
         ' including the top. For example, D = 20 and Diam = 1.5 give 17 < DT <= 23.
         Zb = D(N) - 2 * FrmDesignPile.Diam
         Zt = D(N) + 2 * FrmDesignPile.Diam
-        NumMeas = Int(3 * FrmDesignPile.Diam / Incr + 10)
+        NumMeas = NumTot
         Dim qc(NumMeas) As Single
         J = 1
         Dim QcSum As Single
