@@ -262,14 +262,15 @@ Public Class Modified_Schmertmann
         Dim DB As Single
 
         If AutoLayers Then
-            ' At the last increment only FS1 is set. Both fractions keep their default of zero, so
-            ' Qs(N) there is zero.
+            ' The last increment has no N + 1, so only FS(N) is used.
             If Not N + 1 > NumOfIncr Then
                 FS1 = (FS(N) + FS(N + 1)) / 2
                 SANDFratio = gp_sm(N) / 100
                 SILTFES = (sc_ml(N) + cl_ch(N)) / 100
             Else
                 FS1 = (FS(N) + FS(N)) / 2
+                SANDFratio = gp_sm(N) / 100
+                SILTFES = (sc_ml(N) + cl_ch(N)) / 100
             End If
 
         Else
