@@ -14,32 +14,36 @@ Module ModuleFileData
         ReadFile()
     End Sub
     ''' <summary>
-    ''' Counts delimiter characters in the first data line after the title lines and adds one. Each
-    ''' comma, space or tab counts separately, so "1.0,25.3,0.2" gives 3 but "1.0, 25.3, 0.2" gives
-    ''' 5.
+    ''' Counts runs of delimiter characters in the first data line after the title lines and adds
+    ''' one. A run of commas, spaces or tabs counts once, so "1.0,25.3,0.2" and "1.0, 25.3, 0.2"
+    ''' both give 3.
     ''' </summary>
     Public Function GetNumOfCols()
         FileOpen(InFileNum, InFileName, OpenMode.Input, OpenAccess.Default, OpenShare.Default)
-        Dim i, j, n As Int16
-        For i = 1 To NumTitleLines
+        Try
+            Dim i, j, n As Int16
+            For i = 1 To NumTitleLines
+                DataInColumn = LineInput(InFileNum)
+            Next i
             DataInColumn = LineInput(InFileNum)
-        Next i
-        DataInColumn = LineInput(InFileNum)
-        DataInColumn = Trim(DataInColumn)
-        j = Len(DataInColumn)
-        Dim numcols As Int16
-        numcols = 0
-        For n = 1 To j - 1
-            If Mid(DataInColumn, n, 1) = "," Then
-                numcols = numcols + 1
-            ElseIf Mid(DataInColumn, n, 1) = " " Then
-                numcols = numcols + 1
-            ElseIf Mid(DataInColumn, n, 1) = vbTab Then
-                numcols = numcols + 1
-            End If
-        Next n
-        FileClose(InFileNum)
-        Return numcols + 1
+            DataInColumn = Trim(DataInColumn)
+            j = Len(DataInColumn)
+            Dim numcols As Int16
+            numcols = 0
+            For n = 1 To j - 1
+                If InStr("," & " " & vbTab, Mid(DataInColumn, n + 1, 1)) > 0 Then Continue For
+                If Mid(DataInColumn, n, 1) = "," Then
+                    numcols = numcols + 1
+                ElseIf Mid(DataInColumn, n, 1) = " " Then
+                    numcols = numcols + 1
+                ElseIf Mid(DataInColumn, n, 1) = vbTab Then
+                    numcols = numcols + 1
+                End If
+            Next n
+            Return numcols + 1
+        Finally
+            FileClose(InFileNum)
+        End Try
     End Function
     ''' <summary>
     ''' Reads records of NumOfCols fields with Input. A fourth and fifth field go into k1 and k2 and
@@ -109,6 +113,7 @@ Module ModuleFileData
         ErrStatus = False
         Exit Sub
 dataerror:
+        FileClose(InFileNum)
         MsgBox("Could not read data from file.  Please check that there are no incomplete data lines or that you chose the correct number of title lines.", vbCritical, "Open File Error")
         ErrStatus = True
         Cursor.Current = Cursors.Default
