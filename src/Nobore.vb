@@ -184,9 +184,10 @@ Public Shared Sub Analysis(i As Integer)
     Else
         GWT_adjust = DT(i)
     End If
+    If GWT_adjust < 0 Then GWT_adjust = 0
 
     ' Scour reduction applies only when ProjGroundSurfElev is below ProjElevation. Otherwise Cg
-    ' starts at 1, though the 0.3 to 0.7 bands below still scale it by the sand values.
+    ' starts at 1, and the 0.3 to 0.7 bands below leave it at 1.
     If ProjGroundSurfElev < ProjElevation Then
         If ProjWaterTable > ProjGroundSurfElev Then
             dry_press(i) = DT(i) * sat_un_wt - GWT_adjust * 62.4
@@ -225,6 +226,7 @@ Public Shared Sub Analysis(i As Integer)
     'Case 2: Turn the upper layer as the same as the selected layer
     '#############################################
     'Case 1 and consider scour
+    Dim CgBase As Single = Cg(i)
     If Philipponnat.SandValue(i) > 0.7 Then
         LCPCQs(i) = Cg(i) * LCPC.Qs(i)
         SchmertQs(i) = Cg(i) * Schmert.Qs(i)
@@ -246,10 +248,9 @@ Public Shared Sub Analysis(i As Integer)
 
         'Case 2 and consider scour
     ElseIf Philipponnat.SandValue(i) >= 0.3 And Philipponnat.SandValue(i) <= 0.7 Then
-        ' The expression reduces to Cg(i) * SandValue, e.g. 0.75 * 0.5 = 0.375. Cg(i) is
-        ' overwritten in place, so the tip blocks below start from this scaled value, and every
-        ' later 0.3 to 0.7 tip branch scales it again: a further SandTip of 0.5 gives 0.1875.
-        Cg(i) = 1 - (1 - Cg(i) * Philipponnat.SandValue(i))
+        ' The expression gives 1 - (1 - Cg(i)) * SandValue, e.g. 1 - 0.25 * 0.5 = 0.875. Each
+        ' tip block below starts again from the scour factor held in CgBase.
+        Cg(i) = 1 - (1 - Cg(i)) * Philipponnat.SandValue(i)
         LCPCQs(i) = Cg(i) * LCPC.Qs(i)
         SchmertQs(i) = Cg(i) * Schmert.Qs(i)
         DeRuiterQs(i) = Cg(i) * DeRuiter.Qs(i)
@@ -274,6 +275,7 @@ Public Shared Sub Analysis(i As Integer)
         ERTC3_Sleeve(i) = ERTC3_Sleeve(i - 1) + ERTC3.Qs(i)
         Modify_Schmert_Sleeve(i) = Modify_Schmert_Sleeve(i - 1) + Modified_Schmertmann.Qs(i)
     End If
+    Cg(i) = CgBase
     'Modification for modified Schmertmann, Case 1 and consider scour
     If Modified_Schmertmann.SandTip(i) > 0.7 Then
         Schmert_Tip(i) = Cg(i) * Schmert_Tip(i)
@@ -283,7 +285,7 @@ Public Shared Sub Analysis(i As Integer)
         Probabilistic_Tip(i) = Cg(i) * Probabilistic_Tip(i)
 
     ElseIf Modified_Schmertmann.SandTip(i) >= 0.3 And Modified_Schmertmann.SandTip(i) <= 0.7 Then
-        Cg(i) = 1 - (1 - Cg(i) * Modified_Schmertmann.SandTip(i))
+        Cg(i) = 1 - (1 - Cg(i)) * Modified_Schmertmann.SandTip(i)
         Schmert_Tip(i) = Cg(i) * Schmert_Tip(i)
         Modify_Schmert_Tip(i) = Cg(i) * Modify_Schmert_Tip(i)
         ERTC3_Tip(i) = Cg(i) * ERTC3_Tip(i)
@@ -297,19 +299,21 @@ Public Shared Sub Analysis(i As Integer)
         Probabilistic_Tip(i) = Probabilistic_Tip(i)
     End If
 
+    Cg(i) = CgBase
     If LCPC.SandTip(i) > 0.7 Then
         LCPC_Tip(i) = Cg(i) * LCPC_Tip(i)
     ElseIf LCPC.SandTip(i) >= 0.3 And LCPC.SandTip(i) <= 0.7 Then
-        Cg(i) = 1 - (1 - Cg(i) * LCPC.SandTip(i))
+        Cg(i) = 1 - (1 - Cg(i)) * LCPC.SandTip(i)
         LCPC_Tip(i) = Cg(i) * LCPC_Tip(i)
     Else
         LCPC_Tip(i) = LCPC_Tip(i)
     End If
 
+    Cg(i) = CgBase
     If Philipponnat.SandTip(i) > 0.7 Then
         Philipponnat_Tip(i) = Cg(i) * Philipponnat_Tip(i)
     ElseIf Philipponnat.SandTip(i) >= 0.3 And Philipponnat.SandTip(i) <= 0.7 Then
-        Cg(i) = 1 - (1 - Cg(i) * Philipponnat.SandTip(i))
+        Cg(i) = 1 - (1 - Cg(i)) * Philipponnat.SandTip(i)
         Philipponnat_Tip(i) = Cg(i) * Philipponnat_Tip(i)
     Else
         Philipponnat_Tip(i) = Philipponnat_Tip(i)
