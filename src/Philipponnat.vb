@@ -252,12 +252,15 @@ Class Philipponnat
 
 
         If AutoLayers = True Then
-            ' SandValue, ClayValue and SiltValue are set only when a next increment exists; at the
-            ' last increment they keep their values from the ReDim in Analysis.
+            ' SandValue, ClayValue and SiltValue are taken from the soil fractions at this increment,
+            ' including the last one.
             If N + 1 > NumOfIncr Then               ''se ho superato l'ultima incrementazione di profondita
                 ' Qavg and Qmax written here are the shared class fields, unlike the same-named
                 ' locals in Avg_Layers and Tip_Philipponnat.
                 Qavg = (QTip(N) + QTip(N)) / 2
+                SandValue(N) = gp_sm(N) / 100
+                ClayValue(N) = cl_ch(N) / 100
+                SiltValue(N) = sc_ml(N) / 100
             Else
                 Qavg = (QTip(N) + QTip(N + 1)) / 2
                 SandValue(N) = gp_sm(N) / 100
