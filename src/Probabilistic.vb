@@ -118,6 +118,7 @@ Public Class Probabilistic
         Dim SandFr As Single
         Dim ClayFr As Single
         Dim SandSiltFr As Single
+        Dim FsSum As Single
         Dim Qcont As Integer
 
         'loop for each layer
@@ -128,6 +129,7 @@ Public Class Probabilistic
             SandFr = 0
             ClayFr = 0
             SandSiltFr = 0
+            FsSum = 0
             ' Qcont starts at 1, so Qcont - 1 is the number of readings in the layer; a layer with
             ' no readings gives 0/0, which is NaN in Single arithmetic.
             Qcont = 1
@@ -143,6 +145,7 @@ Public Class Probabilistic
                     SandFr += gp_sm(N) / 100
                     ClayFr += cl_ch(N) / 100
                     SandSiltFr += sc_ml(N) / 100
+                    FsSum += FS(N)
                     'Count the domains that are inside the limits of the layers
                     Qcont += 1
                 End If
@@ -156,6 +159,7 @@ Public Class Probabilistic
             SandFr = SandFr / (Qcont - 1)
             ClayFr = ClayFr / (Qcont - 1)
             SandSiltFr = SandSiltFr / (Qcont - 1)
+            FsSum = FsSum / (Qcont - 1)
 
             ' Loop for every NumOfIncr
             For N = 1 To NumOfIncr Step 1
@@ -166,6 +170,7 @@ Public Class Probabilistic
                     FSand(N) = SandFr
                     FClay(N) = ClayFr
                     FSandSilt(N) = SandSiltFr
+                    FSavg(N) = FsSum
                 End If
             Next N
         Next I 'Continue with the NEXT layer
@@ -312,9 +317,10 @@ Public Class Probabilistic
             AvgFClay = FClay(N)
 
         ElseIf N + 1 > NumOfIncr Then
-            ' The last increment has no N + 1; AvgFSand and AvgFClay stay 0 in this branch, so it
-            ' adds no side capacity.
+            ' The last increment has no N + 1, so only FS(N) is used.
             AvgFSa = (FS(N) + FS(N)) / 2
+            AvgFSand = gp_sm(N) / 100
+            AvgFClay = (sc_ml(N) + cl_ch(N)) / 100
         Else
             ' The side friction averages the two ends of the increment.
             AvgFSa = (FS(N) + FS(N + 1)) / 2
@@ -330,7 +336,7 @@ Public Class Probabilistic
         Dim ClayFriction As Single = 1 / (0.61 + 0.7 * AvgFSa)
 
         ' Calculate friction according the soil type where the NumOfIncr is located
-        Dim QsFriction As Single = SandFriction * AvgFClay + ClayFriction * AvgFSand
+        Dim QsFriction As Single = SandFriction * AvgFSand + ClayFriction * AvgFClay
 
         'Calculate friction = local sleeve friction *friction ratio fraction
         Qs(N) = AvgFSa * QsFriction
