@@ -356,8 +356,10 @@ Friend Class Schmert
 
         ElseIf (N + 1 > NumOfIncr) Then
 
-            ' The last increment has no N + 1; both fractions stay 0, so Qs is 0 here.
+            ' The last increment has no N + 1, so only FS(N) is used.
             AvgFSa = (FS(N) + FS(N)) / 2
+            AvgFSand = gp_sm(N) / 100
+            AvgFClay = (sc_ml(N) + cl_ch(N)) / 100
 
         Else
 
