@@ -183,6 +183,7 @@ Public Class LongTermScour
         Else
             Sig = DT(i)
         End If
+        If Sig < 0 Then Sig = 0
 
         ' 62.4 is the unit weight of water in lb/ft³. Cg is reduced stress over present stress.
         ' For example, SigEff 1000, SigEffA 600 and RF_Scour 0.5 give SigEffPile 800 and Cg 0.8.

@@ -122,11 +122,12 @@ Public Class ShortTermCasing
         Else
             Depth4GWT = DT(i)
         End If
+        If Depth4GWT < 0 Then Depth4GWT = 0
 
         ' The two inner tests split on the same comparison, so exactly one runs. Otherwise Cg is 1
         ' and nothing is reduced.
         If ProjGroundSurfElev < ProjElevation Then ' Below Ground Elevation
-            If ProjWaterTable > ProjGroundSurfElev Then ' GWT is below the ground surface
+            If ProjWaterTable > ProjGroundSurfElev Then ' GWT is above the ground surface
                 AVG_UltS_u(i) = DT(i) * BW_surcharge - (Depth4GWT) * 62.4
                 AVG_UltP(i) = (DT(i) - D_scour2) * (BW_surcharge - 62.4)
                 ' Equivalent to Cg = 1 - RF_Scour * (1 - AVG_UltP / AVG_UltS_u). Example: DT 20,
@@ -138,7 +139,7 @@ Public Class ShortTermCasing
                 Cg(i) = AvgS_u(i) / AVG_UltS_u(i)
             End If
 
-            If ProjWaterTable <= ProjGroundSurfElev Then ' GWT is above the ground surface
+            If ProjWaterTable <= ProjGroundSurfElev Then ' GWT is at or below the ground surface
                 AVG_UltS_u(i) = DT(i) * BW_surcharge - (Depth4GWT) * 62.4
                 ' Here the scour depth shortens only the first term, and the water term keeps the
                 ' full Depth4GWT, unlike the branch above.
@@ -149,10 +150,11 @@ Public Class ShortTermCasing
         Else ' Above Ground Elevation
             Cg(i) = 1
         End If
+        Dim CgBase As Single = Cg(i)
 
-        ' Above 0.7 the full Cg applies. From 0.3 to 0.7 it is scaled by SandValue, and below 0.3
-        ' the unreduced Qs is added. Every branch rebuilds the cumulative sleeve from the previous
-        ' increment, replacing the value set at the top of this method.
+        ' Above 0.7 the full Cg applies. From 0.3 to 0.7 its reduction is scaled by SandValue, and
+        ' below 0.3 the unreduced Qs is added. Every branch rebuilds the cumulative sleeve from the
+        ' previous increment, replacing the value set at the top of this method.
         If Philipponnat.SandValue(i) > 0.7 Then
             LCPCQs(i) = Cg(i) * LCPC.Qs(i)
             SchmertQs(i) = Cg(i) * Schmert.Qs(i)
@@ -170,11 +172,9 @@ Public Class ShortTermCasing
             ERTC3_Sleeve_sc(i) = ERTC3_Sleeve_sc(i - 1) + ERTC3Qs(i)
             Modify_Schmert_Sleeve_sc(i) = Modify_Schmert_Sleeve_sc(i - 1) + Modify_SchmertQs(i)
         ElseIf (Philipponnat.SandValue(i) >= 0.3) AndAlso (Philipponnat.SandValue(i) <= 0.7) Then
-            ' This reduces to Cg * SandValue. Cg(i) itself is overwritten, so each later
-            ' mixed-soil tip branch multiplies the already reduced value again, and reordering
-            ' these blocks changes the results. Example: Cg 0.875 and SandValue 0.5 give 0.4375,
-            ' and a later SandTip of 0.5 then gives 0.21875.
-            Cg(i) = 1 - (1 - Cg(i) * Philipponnat.SandValue(i))
+            ' This gives 1 - (1 - Cg) * SandValue, taken from the unreduced Cg of this increment.
+            ' Example: Cg 0.875 and SandValue 0.5 give 0.9375.
+            Cg(i) = 1 - (1 - CgBase) * Philipponnat.SandValue(i)
             LCPCQs(i) = Cg(i) * LCPC.Qs(i)
             SchmertQs(i) = Cg(i) * Schmert.Qs(i)
             DeRuiterQs(i) = Cg(i) * DeRuiter.Qs(i)
@@ -200,15 +200,17 @@ Public Class ShortTermCasing
             Modify_Schmert_Sleeve_sc(i) = Modify_Schmert_Sleeve_sc(i - 1) + Modified_Schmertmann.Qs(i)
         End If
 
+        Cg(i) = CgBase
         If LCPC.SandTip(i) > 0.7 Then
             LCPC_Tip_sc(i) = Cg(i) * LCPC_Tip_sc(i)
         ElseIf (LCPC.SandTip(i) >= 0.3) AndAlso (LCPC.SandTip(i) <= 0.7) Then
-            Cg(i) = 1 - (1 - Cg(i) * LCPC.SandTip(i))
+            Cg(i) = 1 - (1 - CgBase) * LCPC.SandTip(i)
             LCPC_Tip_sc(i) = Cg(i) * LCPC_Tip_sc(i)
         Else
             LCPC_Tip_sc(i) = LCPC_Tip_sc(i)
         End If
 
+        Cg(i) = CgBase
         ' Modified_Schmertmann.SandTip decides the tip reduction for five methods, not only its
         ' own. LCPC and Philipponnat use their own SandTip.
         If Modified_Schmertmann.SandTip(i) > 0.7 Then
@@ -218,7 +220,7 @@ Public Class ShortTermCasing
             DeRuiter_Tip_sc(i) = Cg(i) * DeRuiter_Tip_sc(i)
             Probabilistic_Tip_sc(i) = Cg(i) * Probabilistic_Tip_sc(i)
         ElseIf (Modified_Schmertmann.SandTip(i) >= 0.3) AndAlso (Modified_Schmertmann.SandTip(i) <= 0.7) Then
-            Cg(i) = 1 - (1 - Cg(i) * Modified_Schmertmann.SandTip(i))
+            Cg(i) = 1 - (1 - CgBase) * Modified_Schmertmann.SandTip(i)
             Schmert_Tip_sc(i) = Cg(i) * Schmert_Tip_sc(i)
             Modify_Schmert_Tip_sc(i) = Cg(i) * Modify_Schmert_Tip_sc(i)
             ERTC3_Tip_sc(i) = Cg(i) * ERTC3_Tip_sc(i)
@@ -232,14 +234,16 @@ Public Class ShortTermCasing
             Probabilistic_Tip_sc(i) = Probabilistic_Tip_sc(i)
         End If
 
+        Cg(i) = CgBase
         If Philipponnat.SandTip(i) > 0.7 Then
             Philipponnat_Tip_sc(i) = Cg(i) * Philipponnat_Tip_sc(i)
         ElseIf (Philipponnat.SandTip(i) >= 0.3) AndAlso (Philipponnat.SandTip(i) <= 0.7) Then
-            Cg(i) = 1 - (1 - Cg(i) * Philipponnat.SandTip(i))
+            Cg(i) = 1 - (1 - CgBase) * Philipponnat.SandTip(i)
             Philipponnat_Tip_sc(i) = Cg(i) * Philipponnat_Tip_sc(i)
         Else
             Philipponnat_Tip_sc(i) = Philipponnat_Tip_sc(i)
         End If
+        Cg(i) = CgBase
 
         LCPC_Ult_sc(i) = LCPC_Tip_sc(i) + LCPC_Sleeve_sc(i)
         Schmert_Ult_sc(i) = Schmert_Tip_sc(i) + Schmert_Sleeve_sc(i)
