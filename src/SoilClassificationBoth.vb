@@ -283,7 +283,7 @@ Module SoilClassificationBoth
             Qn(i) = QTip(i) / Pa
             ' Example: Qn 100 and RF 1 give Isb about 1.91, which is zone 6. FS of 0 makes
             ' Log10(RF) negative infinity and Isb infinite, so such a reading lands in zone 1 when
-            ' QTip is below 12 and in zone 2 otherwise.
+            ' Qn is below 12 and in zone 2 otherwise.
             Isb(i) = ((3.47 - Math.Log10(Qn(i))) ^ 2 + (Math.Log10(RF(i)) + 1.22) ^ 2) ^ 0.5
             Qn_zone1(i) = 12 * Math.Exp(-1.4 * RF(i))
             ' Example: RF 3 gives 1 / 0.0068, about 147. Above RF of about 17.3 the denominator
@@ -294,11 +294,11 @@ Module SoilClassificationBoth
 
         For i As Integer = 0 To NumOfIncr
             'Soil Behavior Type Index (Ic)
-            If QTip(i) < Qn_zone1(i) And RF(i) < 1.76 Then
+            If Qn(i) < Qn_zone1(i) And RF(i) < 1.76 Then
                 Robertson2010(i) = 1
-            ElseIf QTip(i) > Qn_zone8or9(i) And RF(i) > 1.5 And RF(i) < 4.5 Then
+            ElseIf Qn(i) > Qn_zone8or9(i) And RF(i) > 1.5 And RF(i) < 4.5 Then
                 Robertson2010(i) = 8
-            ElseIf QTip(i) > Qn_zone8or9(i) And RF(i) > 4.5 Then
+            ElseIf Qn(i) > Qn_zone8or9(i) And RF(i) > 4.5 Then
                 Robertson2010(i) = 9
             ElseIf Isb(i) < 1.31 Then
                 Robertson2010(i) = 7
