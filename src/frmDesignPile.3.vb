@@ -155,8 +155,8 @@ Partial Public Class FrmDesignPile
         'CAREFUL HERE!!!!
         Ds = D2
         ' Ds moves down from the channel scour increment to the first one with SandValue of 0.5 or
-        ' more. It has no bound, so some increment at or below D2 must meet that value.
-        Do While Philipponnat.SandValue(Ds) < 0.5
+        ' more. It stops at the last increment, NumOfIncr, if none at or below D2 meets that value.
+        Do While Ds < NumOfIncr AndAlso Philipponnat.SandValue(Ds) < 0.5
             Ds = Ds + 1
         Loop
 
