@@ -67,6 +67,10 @@ Public Class BentTests
     Public Sub GridRulesRefuseBadRows()
         Ui.Run(Sub()
                    Dim bent = Batch()
+                   ' A datum of 999.6 is within the 999.99 limit.
+                   bent.TxtElevation.Text = "999.6"
+                   Assert.Equal("999.6", bent.TxtElevation.Text)
+                   bent.TxtElevation.Text = "0"
                    Dim grid = bent.gvBent
                    Dim refusal = Function(column As Integer, value As Object) As String
                                      Fill(grid.Rows(0), "1", "10+00", "14", "Square Concrete", "2", "0", "-5", "100", "0.5")
@@ -81,11 +85,13 @@ Public Class BentTests
                    Assert.Contains("Pile Size is required", refusal(2, "101"))
                    Assert.Contains("Load is required", refusal(11, "1000"))
                    Assert.Contains("Resistance Factor is required", refusal(12, "1.5"))
-                   ' A valid load entered in the grid adds a row for the next bent.
-                   grid.CurrentCell = grid.Rows(1).Cells(11)
-                   grid.Rows(1).Cells(11).Value = "120"
-                   GetType(DataGridView).GetMethod("OnCellEndEdit", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(11, 1)})
-                   Assert.Equal(3, grid.Rows.Count)
+                   ' A valid load entered in the last row adds a row for the next bent; one in an earlier row does not.
+                   For Each row In {1, 0}
+                       grid.CurrentCell = grid.Rows(row).Cells(11)
+                       grid.Rows(row).Cells(11).Value = "120"
+                       GetType(DataGridView).GetMethod("OnCellEndEdit", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(11, row)})
+                       Assert.Equal(3, grid.Rows.Count)
+                   Next
                End Sub)
     End Sub
 End Class

@@ -57,6 +57,15 @@ Public Class DesignTests
                    design.TxtResistance.Text = "1.5"
                    Assert.Contains("Resistance Factor must be greater than zero", Ui.Messages.Last())
                    Assert.Equal("", design.TxtResistance.Text)
+                   ' A factor still typed as "." when Calculate is pressed is asked for, not divided by.
+                   design.TxtFactoredLoad.Text = "100"
+                   design.TxtResistance.Text = "."
+                   Ui.Find(Of Button)(design, "btnGraphPileLength").PerformClick()
+                   Assert.Contains("both Factored Load and Resistance Factor", Ui.Messages.Last())
+                   For Each typed In {"a", "10"}
+                       design.TxtResistance.Text = typed
+                       Assert.Equal("", design.TxtResistance.Text)
+                   Next
                End Sub)
     End Sub
 
@@ -158,6 +167,16 @@ Public Class DesignTests
                    choose("Tip_Option_0", "")
                    Dim deep = Enumerable.Range(1, NumOfIncr).Where(Function(i) D(i) > D(NumOfIncr) - 4 * EqDiam)
                    Assert.Equal(deep.Average(Function(i) QTip(i)), QTipT(NumTot), 3)
+                   ' Option 3 asks again for a value that is not a number.
+                   Ui.OnModal = Sub(f)
+                                    Ui.Find(Of RadioButton)(f, "Tip_Option_2").PerformClick()
+                                    Ui.Find(Of TextBox)(f, "TxtTipEntry").Text = "abc"
+                                    Ui.Find(Of Button)(f, "CmdNext").PerformClick()
+                                    Ui.Find(Of RadioButton)(f, "Tip_Option_1").PerformClick()
+                                    Ui.Find(Of Button)(f, "CmdNext").PerformClick()
+                                End Sub
+                   Ui.ClickLink(design, "LinkLabel2")
+                   Assert.Contains("Enter a numeric value", Ui.Messages.Last())
                End Sub)
     End Sub
 
@@ -207,6 +226,7 @@ Public Class DesignTests
                    Dim axis As Axis = design.Chart2.ChartAreas(0).AxisY
                    Assert.Equal(" Depth (ft.)", axis.Title)
                    Assert.True(axis.IsReversed)
+                   Assert.Contains("Depth =", design.Chart5.Series("Soil").ToolTip)
                    Assert.False(design.TxtElevation.Enabled)
                    design.btnToggle.PerformClick()
                    Assert.Equal(" Elevation (ft.)", axis.Title)
@@ -216,6 +236,10 @@ Public Class DesignTests
                    Assert.True(design.btnAxislabels.Visible)
                    design.btnAxislabels.PerformClick()
                    Assert.Equal(1.0, axis.Interval)
+                   ' With Pile Design Parameters open and no design case chosen yet, the soil chart still switches.
+                   design.btnSwitch.PerformClick()
+                   design.cboClassification.SelectedItem = "Robertson 2010"
+                   Assert.True(design.Chart5.Visible)
                End Sub)
     End Sub
 
@@ -242,6 +266,29 @@ Public Class DesignTests
     End Sub
 
     <Fact>
+    Public Sub AnAllClaySoundingDesigns()
+        Ui.Run(Sub()
+                   Dim clay = {"Clay sounding", "Depth,Tip,Sleeve"}.Concat(Enumerable.Range(1, 200).Select(Function(i) $"{i * 0.2:0.00},12,0.55")).ToArray()
+                   Flow.Plotted(Ui.DataFile("clay.csv", clay)).btnNext.PerformClick()
+                   Dim design = Ui.Shown(Of FrmDesignPile)()
+                   design.chbxLCPC.Checked = True
+                   Flow.Calculate(design, 0)
+                   Assert.True(LongTermScour.LCPC_Ult_lt(NumOfIncr) > 0)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WithoutScourNoCaseReducesTheCapacities()
+        Ui.Run(Sub()
+                   ' The example's ground surface is at the datum, so nothing is scoured, in mixed soils too.
+                   Flow.Designed()
+                   Assert.Contains(Enumerable.Range(1, NumOfIncr), Function(i) LCPC.SandTip(i) >= 0.3 AndAlso LCPC.SandTip(i) <= 0.7)
+                   Assert.Equal(LCPC.LCPC_Tip, Nobore.LCPC_Tip)
+                   Assert.Equal(LCPC.LCPC_Tip.Skip(D1), ShortTermCasing.LCPC_Tip_sc.Skip(D1))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub LcpcTipAndCombinedMatchAHandCalculation()
         Ui.Run(Sub()
                    Flow.Designed()
@@ -249,6 +296,9 @@ Public Class DesignTests
                    Dim k As Integer = 98
                    Dim sand As Double = gp_sm(k) / 100, clay As Double = (sc_ml(k) + cl_ch(k)) / 100
                    Assert.Equal(180 * (0.375 * sand + 0.6 * clay) * (14 / 12.0) ^ 2, LCPC.LCPC_Tip(k), 2)
+                   ' Probabilistic side friction weights its sand and clay factors by their own fractions.
+                   Dim sleeve As Double = (FS(k) + FS(k + 1)) / 2
+                   Assert.Equal(sleeve * (sand / (0.74 + 1.62 * sleeve) + clay / (0.61 + 0.7 * sleeve)) * Perimeter * Incr, Probabilistic.Qs(k), 3)
                    Dim product As Double = LCPC.LCPC_Ult(k) ^ 0.147 * Modified_Schmertmann.ModSchmert_Ult(k) ^ 0.159 * DeRuiter.DeRuiter_Ult(k) ^ 0.174 *
                                            Philipponnat.Philipponnat_Ult(k) ^ 0.188 * Probabilistic.Probabilistic_Ult(k) ^ 0.163 * ERTC3.ERTC3_Ult(k) ^ 0.17
                    Assert.Equal(0.994 * product, Combined.Combined_Ult(k), 2)

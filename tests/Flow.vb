@@ -35,13 +35,13 @@ Friend Module Flow
         form.TxtLocalScour.Text = "-5"
     End Sub
 
-    ''' <summary>Imports the Standard sounding and plots it: FrmPlotData is then open.</summary>
-    Function Plotted() As FrmPlotData
+    ''' <summary>Imports the Standard sounding, or the given one, and plots it: FrmPlotData is then open.</summary>
+    Function Plotted(Optional file As String = Nothing) As FrmPlotData
         Dim form = Ui.Shown(Of FrmOpen)()
         form.Show()
         form.RadioEnglish.Checked = True
         form.RadioStandard.Checked = True
-        Open(Sounding("standard.csv"), "2")
+        Open(If(file, Sounding("standard.csv")), "2")
         Elevations()
         form.CmdPlot.PerformClick()
         Return Ui.Shown(Of FrmPlotData)()

@@ -58,6 +58,10 @@ Public Class OutputTests
                    File.Delete(InFileName & "_analysis.txt")
                    Save(design, "BtnSpace", "BtnCancel")
                    Assert.False(File.Exists(InFileName & "_analysis.txt"))
+                   ' Cancel after picking another format writes nothing either.
+                   File.Delete(InFileName & "_analysis.csv")
+                   Save(design, "BtnComma", "BtnCancel")
+                   Assert.False(File.Exists(InFileName & "_analysis.csv"))
                    Ui.Answers.Enqueue(Nothing)
                    Save(design, "BtnExcel")
                    Assert.DoesNotContain("Excel Export Successful", Ui.Messages)

@@ -35,6 +35,7 @@ Public Class PlotTests
                    Assert.Equal(40.0, plot.Chart1.Series(0).Points(199).YValues(0))
                    Assert.Equal(4.0, plot.Chart1.Series(1).Points(0).YValues(0))
                    Assert.Equal(axis.Maximum, plot.Chart4.ChartAreas(0).AxisX.Maximum)
+                   Assert.Contains("Depth =", plot.Chart5.Series("Soil").ToolTip)
                    plot.btnToggle.PerformClick()
                    Assert.Equal(" Elevation (ft.)", axis.Title)
                End Sub)
@@ -68,8 +69,13 @@ Public Class PlotTests
     <Fact>
     Public Sub ZoomAllWithNoZoomSaysSo()
         Ui.Run(Sub()
-                   Flow.Plotted().btnZoom.PerformClick()
+                   Dim plot = Flow.Plotted()
+                   plot.btnZoom.PerformClick()
                    Assert.Contains("Perform a 'Zoom'", Ui.Messages.Last())
+                   ' A zoom below the readings makes the other charts follow over every reading.
+                   plot.Chart2.ChartAreas(0).AxisY.ScaleView.Zoom(-60, -50)
+                   plot.btnZoom.PerformClick()
+                   Assert.Equal("Zoom Out", plot.btnZoom.Text)
                End Sub)
     End Sub
 
