@@ -14,7 +14,7 @@ Partial Public Class FrmDesignPile
 
 #Region "Variable Initializations"
 
-    Public Sub FrmPileDesign_Load(eventSender As Object, eventArgs As EventArgs) Handles MyBase.Load
+    Public Sub FrmDesignPile_Load(eventSender As Object, eventArgs As EventArgs) Handles MyBase.Load
 
         TxtElevation.Text = ProjElevation
         TxtWaterTable.Text = ProjWaterTable

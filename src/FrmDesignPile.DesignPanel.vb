@@ -80,7 +80,7 @@ Partial Public Class FrmDesignPile
     Private Sub chbxLCPC_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbxLCPC.CheckedChanged
         Checkboxes()
     End Sub
-    Private Sub chbxShmert_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbxSchmert.CheckedChanged
+    Private Sub chbxSchmert_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbxSchmert.CheckedChanged
         Checkboxes()
     End Sub
     Private Sub chbxdeRuiter_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbxdeRuiter.CheckedChanged

@@ -43,7 +43,7 @@ Public Class FrmOpen
         ' NumTitleLines is copied by hand on the next line.
         ComboTitleLines.Text = 10
         Declarations.NumTitleLines = CShort(ComboTitleLines.Text)
-        ' Checking English runs RadioButton2_CheckedChanged, which sets Units = 1.
+        ' Checking English runs RadioEnglish_CheckedChanged, which sets Units = 1.
         RadioEnglish.Checked = True
         Declarations.YToggle = 1
 
@@ -171,15 +171,15 @@ Public Class FrmOpen
         Exit Sub
 OpenFile_Click_Error:
     End Sub
-    Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioMV.CheckedChanged
+    Private Sub RadioMV_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioMV.CheckedChanged
         If RadioMV.Checked = True Then Units = 0
     End Sub
 
-    Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioEnglish.CheckedChanged
+    Private Sub RadioEnglish_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioEnglish.CheckedChanged
         If RadioEnglish.Checked = True Then Units = 1
     End Sub
 
-    Private Sub RadioButton3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioSI.CheckedChanged
+    Private Sub RadioSI_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioSI.CheckedChanged
         If RadioSI.Checked = True Then Units = 2
     End Sub
 
@@ -340,7 +340,7 @@ OpenFile_Click_Error:
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdAbout.Click
+    Private Sub CmdAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdAbout.Click
 
         'Displays FrmAbout
         FrmAbout.ShowDialog()
@@ -553,7 +553,7 @@ OpenFile_Click_Error:
         End If
 
     End Sub
-    Private Sub TxtBridgeScourElev_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtChannelScourElev.TextChanged
+    Private Sub TxtChannelScourElev_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtChannelScourElev.TextChanged
         'handle user error with number format: 000.00, required field
         'Channel scour elevation is required
 
@@ -1053,7 +1053,7 @@ ReadFile_Error:
 
     End Sub
 
-    Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
 
         'fill info in with test info

@@ -560,7 +560,7 @@ Public Class FrmPlotData
             MsgBox("Perform a 'Zoom' on one of the graphs before you 'Zoom All' .. ", MsgBoxStyle.Information)
         End If
     End Sub
-    Private Sub Button3_Click_1(sender As Object, e As EventArgs) Handles BtnInput.Click
+    Private Sub BtnInput_Click(sender As Object, e As EventArgs) Handles BtnInput.Click
         FrmOpen.Visible = True
         Me.Close()
         Me.Dispose()

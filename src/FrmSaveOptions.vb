@@ -26,12 +26,12 @@ Public Class FrmSaveOptions
         If isInitialised Then OutputFormat = 3
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles BtnCancel.Click
+    Private Sub BtnCancel_Click(sender As Object, e As EventArgs) Handles BtnCancel.Click
         OutputFormat = formatOnOpen
         Me.Close()
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles BtnNext.Click
+    Private Sub BtnNext_Click(sender As Object, e As EventArgs) Handles BtnNext.Click
         FrmDesignPile.btnSave.Text = "Saving...."
         FrmDesignPile.btnSave.BackColor = Color.LightGreen
 

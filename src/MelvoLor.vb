@@ -198,7 +198,7 @@ Partial Public Class FrmDesignPile
         FrmTipOptions.ShowDialog()
     End Sub
 
-    Private Sub ButtonAxislabels_Click(sender As System.Object, e As System.EventArgs) Handles btnAxislabels.Click
+    Private Sub btnAxislabels_Click(sender As System.Object, e As System.EventArgs) Handles btnAxislabels.Click
         ' When zoomed, labels and grid fall on every unit. Otherwise they fall every 10 units with
         ' the minor grid off. The button hides after one use.
         If Chart2.ChartAreas(0).AxisY.ScaleView.IsZoomed Then
@@ -320,13 +320,11 @@ Class Almeida
         Dim J, K As Integer
         Dim Zb, Zt As Single
         Dim QTipTst As Single
-        Dim NumMeas As Integer
         ' The averaging window spans two diameters either side of D(N), excluding the bottom and
         ' including the top. For example, D = 20 and Diam = 1.5 give 17 < DT <= 23.
         Zb = D(N) - 2 * FrmDesignPile.Diam
         Zt = D(N) + 2 * FrmDesignPile.Diam
-        NumMeas = NumTot
-        Dim qc(NumMeas) As Single
+        Dim qc(NumTot) As Single
         J = 1
         Dim QcSum As Single
         QcSum = 0

@@ -118,7 +118,6 @@ Public Class Modified_Schmertmann
 
     End Sub
     Public Shared Sub Tip_Schmert(ByVal N As Integer)
-        EqDiam = EqDiam
 
 
         Dim BotElev As Single = D(N)
