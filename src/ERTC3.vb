@@ -149,19 +149,16 @@ Class ERTC3
     Shared Sub Sleeve_ERTC3(ByVal N As Object)
 
         If AutoLayers = True Then
-            ' At the last increment qc is not averaged with a next reading; the soil fractions
-            ' come from the increment itself.
+            ' At the last increment qc is not averaged with a next reading. The soil fractions
+            ' come from the increment itself, the last one included.
             If N + 1 > NumOfIncr Then
                 Qavg = (QTip(N) + QTip(N)) / 2
-                SandValue = gp_sm(N) / 100
-                ClayValue = cl_ch(N) / 100
-                SiltValue = sc_ml(N) / 100
             Else
                 Qavg = (QTip(N) + QTip(N + 1)) / 2
-                SandValue = gp_sm(N) / 100
-                ClayValue = cl_ch(N) / 100
-                SiltValue = sc_ml(N) / 100
             End If
+            SandValue = gp_sm(N) / 100
+            ClayValue = cl_ch(N) / 100
+            SiltValue = sc_ml(N) / 100
         Else
             Qavg = QTavg(N)
             SandValue = FSand(N)

@@ -194,19 +194,16 @@ Public Class LCPC
     End Sub
     Public Shared Sub Sleeve_LCPC(ByVal N As Integer)
         If AutoLayers = True Then
-            ' At the last increment qc is not averaged with a next reading; the soil fractions
-            ' come from the increment itself.
+            ' At the last increment qc is not averaged with a next reading. The soil fractions
+            ' come from the increment itself, the last one included.
             If (N + 1) > NumOfIncr Then
                 Qavg = (QTip(N) + QTip(N)) / 2
-                SandValue = gp_sm(N) / 100
-                ClayValue = (sc_ml(N) + cl_ch(N)) / 100
-                SSValue = (gp_sm(N) + sc_ml(N)) / 100
             Else
                 Qavg = (QTip(N) + QTip(N + 1)) / 2
-                SandValue = gp_sm(N) / 100
-                ClayValue = (sc_ml(N) + cl_ch(N)) / 100
-                SSValue = (gp_sm(N) + sc_ml(N)) / 100
             End If
+            SandValue = gp_sm(N) / 100
+            ClayValue = (sc_ml(N) + cl_ch(N)) / 100
+            SSValue = (gp_sm(N) + sc_ml(N)) / 100
         Else
             Qavg = QTavg(N)
             SandValue = FSand(N)

@@ -261,16 +261,15 @@ Public Class Modified_Schmertmann
         Dim DB As Single
 
         If AutoLayers Then
-            ' The last increment has no N + 1, so only FS(N) is used.
+            ' The last increment has no N + 1, so only FS(N) is used. The soil fractions come
+            ' from the increment itself, the last one included.
             If Not N + 1 > NumOfIncr Then
                 FS1 = (FS(N) + FS(N + 1)) / 2
-                SANDFratio = gp_sm(N) / 100
-                SILTFES = (sc_ml(N) + cl_ch(N)) / 100
             Else
                 FS1 = (FS(N) + FS(N)) / 2
-                SANDFratio = gp_sm(N) / 100
-                SILTFES = (sc_ml(N) + cl_ch(N)) / 100
             End If
+            SANDFratio = gp_sm(N) / 100
+            SILTFES = (sc_ml(N) + cl_ch(N)) / 100
 
         Else
             FS1 = FSavg(N)

@@ -258,16 +258,12 @@ Class Philipponnat
                 ' Qavg and Qmax written here are the shared class fields, unlike the same-named
                 ' locals in Avg_Layers and Tip_Philipponnat.
                 Qavg = (QTip(N) + QTip(N)) / 2
-                SandValue(N) = gp_sm(N) / 100
-                ClayValue(N) = cl_ch(N) / 100
-                SiltValue(N) = sc_ml(N) / 100
             Else
                 Qavg = (QTip(N) + QTip(N + 1)) / 2
-                SandValue(N) = gp_sm(N) / 100
-                ClayValue(N) = cl_ch(N) / 100
-                SiltValue(N) = sc_ml(N) / 100
-
             End If
+            SandValue(N) = gp_sm(N) / 100
+            ClayValue(N) = cl_ch(N) / 100
+            SiltValue(N) = sc_ml(N) / 100
 
         Else
             Qavg = QTavg(N)
