@@ -1092,7 +1092,10 @@ ReadFile_Error:
         Dim RF_Scour As Single
         Dim xArray As Array
 
-        If TextBox7.Text.Length > 1 Then
+        ' An empty box, which is what a refused entry leaves, stores no reduction, as before any
+        ' entry.
+        Declarations.RF_Scour = 0
+        If TextBox7.Text.Length > 0 Then
             If IsNumeric(TextBox7.Text) Then
 
                 RF_Scour = CSng(TextBox7.Text)
