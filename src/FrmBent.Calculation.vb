@@ -788,11 +788,11 @@ Partial Public Class FrmBent
                     cmdBent.Enabled = True
                     Exit Sub
                 Else
-                    ' The scan starts at the second-to-last row and moves toward row 0. The first
+                    ' The scan starts at the last row and moves toward row 0. The first
                     ' hit is the largest row index where the design Rult either equals the
                     ' required value or crosses it, being above it at RowJ and below it at RowJ -
                     ' 1. Exit For keeps that first hit.
-                    For RowJ = datBent.Rows.Count - 2 To 0 Step -1
+                    For RowJ = datBent.Rows.Count - 1 To 0 Step -1
                         If datBent.Rows(RowJ).Item(4).ToString = h.Cells(16).Value Then
                             ' On an exact match, this row's own elevation and its prebore and
                             ' nobore Ult values are used without interpolation.

@@ -128,10 +128,10 @@ Partial Public Class FrmDesignPile
                         Exit Sub
                     End If
 
-                    ' Scans from the second-to-last row toward row 0. The scan stops at
-                    ' its first hit, so the row used is the one nearest the end of the table where
-                    ' this column meets or brackets the required resistance.
-                    For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                    ' Scans from the last row toward row 0. The scan stops at its first hit, so
+                    ' the row used is the one nearest the end of the table where this column meets
+                    ' or brackets the required resistance.
+                    For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                         ' The exact hit is tested on text, not on the number: the cell's ToString
                         ' must equal the text box character for character. "400" and "400.0" do
                         ' not match. A quotient such as 300 / 0.7 gives a long Decimal string that
@@ -175,7 +175,7 @@ Partial Public Class FrmDesignPile
                         Exit Sub
                     End If
 
-                    For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                    For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                         If dat.Rows(i)("LCPC_Ult_Design").ToString = TxtPileLoad.Text Then
                             TxtMinTipCap.Text = dat.Rows(i)("Elev").ToString
 
@@ -199,7 +199,7 @@ Partial Public Class FrmDesignPile
                         Exit Sub
                     End If
 
-                    For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                    For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                         If dat.Rows(i)("LCPC_Ult_Prebore").ToString = TxtPileLoad.Text Then
                             TxtMinTipCap.Text = dat.Rows(i)("Elev").ToString
 
@@ -224,7 +224,7 @@ Partial Public Class FrmDesignPile
                         Exit Sub
                     End If
 
-                    For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                    For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                         If dat.Rows(i)("Schmert_Ult").ToString = TxtPileLoad.Text Then
                             TxtMinTipCap.Text = dat.Rows(i)("Elev").ToString
 
@@ -249,7 +249,7 @@ Partial Public Class FrmDesignPile
                         Exit Sub
                     End If
 
-                    For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                    For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                         If dat.Rows(i)("Schmert_Ult_Design").ToString = TxtPileLoad.Text Then
                             TxtMinTipCap.Text = dat.Rows(i)("Elev").ToString
 
@@ -274,7 +274,7 @@ Partial Public Class FrmDesignPile
                         Exit Sub
                     End If
 
-                    For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                    For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                         If dat.Rows(i)("Schmert_Ult_Prebore").ToString = TxtPileLoad.Text Then
                             TxtMinTipCap.Text = dat.Rows(i)("Elev").ToString
 
@@ -299,7 +299,7 @@ Partial Public Class FrmDesignPile
                         Exit Sub
                     End If
 
-                    For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                    For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                         If dat.Rows(i)("DeRuiter_Ult").ToString = TxtPileLoad.Text Then
                             TxtMinTipCap.Text = dat.Rows(i)("Elev").ToString
 
@@ -324,7 +324,7 @@ Partial Public Class FrmDesignPile
                         Exit Sub
                     End If
 
-                    For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                    For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                         If dat.Rows(i)("DeRuiter_Ult_Design").ToString = TxtPileLoad.Text Then
                             TxtMinTipCap.Text = dat.Rows(i)("Elev").ToString
 
@@ -349,7 +349,7 @@ Partial Public Class FrmDesignPile
                         Exit Sub
                     End If
 
-                    For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                    For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                         If dat.Rows(i)("DeRuiter_Ult_Prebore").ToString = TxtPileLoad.Text Then
                             TxtMinTipCap.Text = dat.Rows(i)("Elev").ToString
 
@@ -373,7 +373,7 @@ Partial Public Class FrmDesignPile
                         Exit Sub
                     End If
 
-                    For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                    For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                         If dat.Rows(i)("Probabilistic_Ult").ToString = TxtPileLoad.Text Then
                             TxtMinTipCap.Text = dat.Rows(i)("Elev").ToString
 
@@ -397,7 +397,7 @@ Partial Public Class FrmDesignPile
                         Exit Sub
                     End If
 
-                    For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                    For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                         If dat.Rows(i)("Probabilistic_Ult_Design").ToString = TxtPileLoad.Text Then
                             TxtMinTipCap.Text = dat.Rows(i)("Elev").ToString
 
@@ -421,7 +421,7 @@ Partial Public Class FrmDesignPile
                         Exit Sub
                     End If
 
-                    For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                    For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                         If dat.Rows(i)("Probabilistic_Ult_Prebore").ToString = TxtPileLoad.Text Then
                             TxtMinTipCap.Text = dat.Rows(i)("Elev").ToString
 
@@ -445,7 +445,7 @@ Partial Public Class FrmDesignPile
                         Exit Sub
                     End If
 
-                    For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                    For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                         If dat.Rows(i)("Philipponnat_Ult").ToString = TxtPileLoad.Text Then
                             TxtMinTipCap.Text = dat.Rows(i)("Elev").ToString
 
@@ -469,7 +469,7 @@ Partial Public Class FrmDesignPile
                         Exit Sub
                     End If
 
-                    For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                    For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                         If dat.Rows(i)("Philipponnat_Ult_Design").ToString = TxtPileLoad.Text Then
                             TxtMinTipCap.Text = dat.Rows(i)("Elev").ToString
 
@@ -493,7 +493,7 @@ Partial Public Class FrmDesignPile
                         Exit Sub
                     End If
 
-                    For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                    For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                         If dat.Rows(i)("Philipponnat_Ult_Prebore").ToString = TxtPileLoad.Text Then
                             TxtMinTipCap.Text = dat.Rows(i)("Elev").ToString
 
@@ -517,7 +517,7 @@ Partial Public Class FrmDesignPile
                         Exit Sub
                     End If
 
-                    For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                    For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                         If dat.Rows(i)("ERTC3_Ult").ToString = TxtPileLoad.Text Then
                             TxtMinTipCap.Text = dat.Rows(i)("Elev").ToString
 
@@ -541,7 +541,7 @@ Partial Public Class FrmDesignPile
                         Exit Sub
                     End If
 
-                    For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                    For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                         If dat.Rows(i)("ERTC3_Ult_Design").ToString = TxtPileLoad.Text Then
                             TxtMinTipCap.Text = dat.Rows(i)("Elev").ToString
 
@@ -565,7 +565,7 @@ Partial Public Class FrmDesignPile
                         Exit Sub
                     End If
 
-                    For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                    For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                         If dat.Rows(i)("ERTC3_Ult_Prebore").ToString = TxtPileLoad.Text Then
                             TxtMinTipCap.Text = dat.Rows(i)("Elev").ToString
 
@@ -591,7 +591,7 @@ Partial Public Class FrmDesignPile
                         Exit Sub
                     End If
 
-                    For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                    For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                         If dat.Rows(i)("ModSchmert_Ult").ToString = TxtPileLoad.Text Then
                             TxtMinTipCap.Text = dat.Rows(i)("Elev").ToString
 
@@ -616,7 +616,7 @@ Partial Public Class FrmDesignPile
                         Exit Sub
                     End If
 
-                    For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                    For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                         If dat.Rows(i)("ModSchmert_Ult_Design").ToString = TxtPileLoad.Text Then
                             TxtMinTipCap.Text = dat.Rows(i)("Elev").ToString
 
@@ -641,7 +641,7 @@ Partial Public Class FrmDesignPile
                         Exit Sub
                     End If
 
-                    For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                    For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                         If dat.Rows(i)("ModSchmert_Ult_Prebore").ToString = TxtPileLoad.Text Then
                             TxtMinTipCap.Text = dat.Rows(i)("Elev").ToString
 
@@ -665,7 +665,7 @@ Partial Public Class FrmDesignPile
                         Exit Sub
                     End If
 
-                    For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                    For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                         If dat.Rows(i)("Combined_Ult").ToString = TxtPileLoad.Text Then
                             TxtMinTipCap.Text = dat.Rows(i)("Elev").ToString
 
@@ -689,7 +689,7 @@ Partial Public Class FrmDesignPile
                         Exit Sub
                     End If
 
-                    For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                    For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                         If dat.Rows(i)("Combined_Ult_Design").ToString = TxtPileLoad.Text Then
                             TxtMinTipCap.Text = dat.Rows(i)("Elev").ToString
 
@@ -713,7 +713,7 @@ Partial Public Class FrmDesignPile
                         Exit Sub
                     End If
 
-                    For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                    For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                         If dat.Rows(i)("Combined_Ult_Prebore").ToString = TxtPileLoad.Text Then
                             TxtMinTipCap.Text = dat.Rows(i)("Elev").ToString
 
@@ -813,9 +813,9 @@ Partial Public Class FrmDesignPile
 
                     Case "LCPC_Design"
                         ' This scan expects elevation to fall as the row index rises. It runs from
-                        ' row Count - 2 toward row 0 and stops at the first exact text match or
+                        ' row Count - 1 toward row 0 and stops at the first exact text match or
                         ' bracketing pair.
-                        For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                        For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                             ' The match is on text, so "40" and "40.0" differ. An exact match
                             ' copies the three cells unrounded and does not touch the WithPD and
                             ' WithoutPD series, which only the interpolated branch updates.
@@ -884,7 +884,7 @@ Partial Public Class FrmDesignPile
 
                     Case "Schmertmann_Design"
                         ' Same lookup as LCPC_Design, on the Schmert_ columns.
-                        For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                        For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                             If dat.Rows(i)("Elev").ToString = TxtTipElev.Text Then
 
 
@@ -936,7 +936,7 @@ Partial Public Class FrmDesignPile
 
                     Case "DeRuiter and Berigen_Design"
                         ' Same lookup as LCPC_Design, on the DeRuiter_ columns.
-                        For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                        For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                             If dat.Rows(i)("Elev").ToString = TxtTipElev.Text Then
                                 TxtUltimate.Text = dat.Rows(i)("DeRuiter_Ult_Design").ToString
                                 TxtPrebore.Text = dat.Rows(i)("DeRuiter_Ult_Prebore").ToString
@@ -986,7 +986,7 @@ Partial Public Class FrmDesignPile
 
                     Case "Probabilistic_Design"
                         ' Same lookup as LCPC_Design, on the Probabilistic_ columns.
-                        For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                        For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                             If dat.Rows(i)("Elev").ToString = TxtTipElev.Text Then
 
 
@@ -1038,7 +1038,7 @@ Partial Public Class FrmDesignPile
 
                     Case "Philipponnat_Design"
                         ' Same lookup as LCPC_Design, on the Philipponnat_ columns.
-                        For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                        For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                             If dat.Rows(i)("Elev").ToString = TxtTipElev.Text Then
 
 
@@ -1091,7 +1091,7 @@ Partial Public Class FrmDesignPile
 
                     Case "ERTC3_Design"
                         ' Same lookup as LCPC_Design, on the ERTC3_ columns.
-                        For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                        For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                             If dat.Rows(i)("Elev").ToString = TxtTipElev.Text Then
 
 
@@ -1144,7 +1144,7 @@ Partial Public Class FrmDesignPile
 
                     Case "Modified Schmertmann_Design"
                         ' Same lookup as LCPC_Design, on the ModSchmert_ columns.
-                        For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                        For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                             If dat.Rows(i)("Elev").ToString = TxtTipElev.Text Then
 
 
@@ -1196,7 +1196,7 @@ Partial Public Class FrmDesignPile
 
                     Case "Combined_Design"
                         ' Same lookup as LCPC_Design, on the Combined_ columns.
-                        For i As Integer = dat.Rows.Count - 2 To 0 Step -1
+                        For i As Integer = dat.Rows.Count - 1 To 0 Step -1
                             If dat.Rows(i)("Elev").ToString = TxtTipElev.Text Then
 
 

@@ -48,6 +48,12 @@ Public Class BentTests
                    For Each row As DataGridViewRow In bent.gvBent.Rows
                        results.Add(String.Join("|", Enumerable.Range(14, 5).Select(Function(c) row.Cells(c).Value)))
                    Next
+                   ' Bent 2 again, with a load whose required resistance lies between its last two increments' design Rult.
+                   Dim last As Integer = NumOfIncr - 1
+                   bent.gvBent.Rows(1).Cells(11).Value = Math.Round((LongTermScour.LCPC_Ult_lt(last - 1) + LongTermScour.LCPC_Ult_lt(last)) / 2 * 0.75, 2).ToString()
+                   Ui.Find(Of Button)(bent, "cmdBent").PerformClick()
+                   Dim share As Double = (CDbl(bent.gvBent.Rows(1).Cells(16).Value) - LongTermScour.LCPC_Ult_lt(last)) / (LongTermScour.LCPC_Ult_lt(last - 1) - LongTermScour.LCPC_Ult_lt(last))
+                   Assert.Equal(Elev(last) + share * (Elev(last - 1) - Elev(last)), CDbl(bent.gvBent.Rows(1).Cells(14).Value), 2)
                    bent.Button3.PerformClick()
                    Assert.True(Ui.Shown(Of FrmDesignPile).Visible)
                End Sub)

@@ -42,6 +42,12 @@ Public Class DesignTests
                    Assert.Equal(Math.Round(2 - tip, 2), CDbl(design.txtPileLengthforCapacity.Text))
                    Assert.Equal(Math.Ceiling(Math.Max(2 - tip, 26)), CDbl(design.TxtDesign.Text))
                    Assert.True(design.Chart2.Series("ReqPileLength").Enabled)
+                   ' A required resistance between the last two increments' capacities is found between them.
+                   Dim last As Integer = NumOfIncr - 1
+                   Dim load As Double = Math.Round((LongTermScour.LCPC_Ult_lt(last - 1) + LongTermScour.LCPC_Ult_lt(last)) / 4, 1)
+                   Flow.PileLength(design, load.ToString())
+                   share = (2 * load - LongTermScour.LCPC_Ult_lt(last)) / (LongTermScour.LCPC_Ult_lt(last - 1) - LongTermScour.LCPC_Ult_lt(last))
+                   Assert.Equal(Elev(last) + share * (Elev(last - 1) - Elev(last)), CDbl(design.TxtMinTipCap.Text), 2)
                End Sub)
     End Sub
 
@@ -84,6 +90,12 @@ Public Class DesignTests
                    Assert.Equal(at(LongTermScour.LCPC_Ult_lt), CDbl(design.TxtUltimate.Text), 1)
                    Assert.Equal(at(ShortTermCasing.LCPC_Ult_sc), CDbl(design.TxtPrebore.Text), 1)
                    Assert.Equal(at(Nobore.LCPC_Ult), CDbl(design.TxtNobore.Text), 1)
+                   ' A tip between the last two increments is interpolated between them too.
+                   design.TxtCutoff.Text = CStr(Math.Round(2 - (Elev(NumOfIncr - 1) + Elev(NumOfIncr - 2)) / 2, 2))
+                   Ui.Find(Of Button)(design, "btnGraphPileLoad").PerformClick()
+                   i = NumOfIncr - 1
+                   share = (CDbl(design.TxtTipElev.Text) - Elev(i - 1)) / (Elev(i) - Elev(i - 1))
+                   Assert.Equal(at(LongTermScour.LCPC_Ult_lt), CDbl(design.TxtUltimate.Text), 1)
                End Sub)
     End Sub
 
